@@ -85,10 +85,25 @@ namespace AxMiriTra {
         private _DZalvinorSIPUserAgentOCXEvents_OnUnHoldCallEventHandler onUnHoldCallEventHandler;
         
         /// <summary>
-        /// The string here must match the ClsidAttribute on the class.
+        /// The string here must match the ClsidAttribute on the class. Under Mono no ActiveX
+        /// control is hosted and AttachInterfaces and CreateSink are never called: the engine
+        /// stand-in is created here as the control, and the event multicaster is handed to it in
+        /// place of the COM connection point.
         /// </summary>
         public AxZalvinorSIPUserAgentOCX() : 
                 base("2935849a-3f6a-4df8-8395-cf9ab3be1835") {
+            this.eventMulticaster = new AxMiriTra.AxZalvinorSIPUserAgentOCXEventMulticaster(this);
+            this.ocx = new SIPUserAgentStandIn.SIPUserAgent(this.eventMulticaster);
+        }
+
+        /// <summary>
+        /// The control is windowless and stays hidden: Mono's AxHost can neither create its
+        /// handle nor change its visibility.
+        /// </summary>
+        protected override void CreateHandle() {
+        }
+
+        protected override void SetVisibleCore(bool value) {
         }
 
         /// <summary>

@@ -1112,6 +1112,196 @@ namespace AxMiriTra
     ///Delegate type for hooking up OnChatRecvMsgText notifications.
     ///</summary>
     public delegate void _DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTextEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTextEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnChatRecvMsgTypingStart notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTypingStartEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTypingStartEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnChatRecvMsgTypingStop notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTypingStopEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTypingStopEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnChatSendMsgTextFail notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTextFailEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTextFailEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnChatSendMsgTextSuccess notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTextSuccessEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTextSuccessEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnChatSendMsgTypingFail notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTypingFailEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTypingFailEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnChatSendMsgTypingSuccess notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTypingSuccessEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTypingSuccessEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnConnecting notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnConnectingEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnConnectingEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnDTMFDigit notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnDTMFDigitEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnDTMFDigitEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnDetectedAMD notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnDetectedAMDEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnDetectedAMDEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnDisconnectCall notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnDisconnectCallEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnDisconnectCallEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnFailToConnect notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnFailToConnectEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToConnectEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnFailToHold notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnFailToHoldEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToHoldEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnFailToReRegisterEx notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnFailToReRegisterExEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToReRegisterExEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnFailToRegisterEx notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnFailToRegisterExEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToRegisterExEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnFailToTransfer notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnFailToTransferEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToTransferEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnFailToUnHold notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnFailToUnHoldEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToUnHoldEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnGeneralFailureResponse notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnGeneralFailureResponseEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnGeneralFailureResponseEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnHoldCall notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnHoldCallEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnHoldCallEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnIncomingCall notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnIncomingCallEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingCallEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnIncomingCallRingingStart notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnIncomingCallRingingStartEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingCallRingingStartEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnIncomingCallRingingStop notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnIncomingCallRingingStopEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingCallRingingStopEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnIncomingDiagnostic notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnIncomingDiagnosticEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingDiagnosticEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnMsgNOTIFY notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnMsgNOTIFYEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnMsgNOTIFYEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnOutgoingDiagnostic notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnOutgoingDiagnosticEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnOutgoingDiagnosticEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnPlayWaveDone notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnPlayWaveDoneEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnPlayWaveDoneEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnProvisionalResponse notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnProvisionalResponseEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnProvisionalResponseEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnRedirectionResponse notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnRedirectionResponseEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnRedirectionResponseEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnRequestFailureResponse notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnRequestFailureResponseEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnRequestFailureResponseEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnServerFailureResponse notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnServerFailureResponseEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnServerFailureResponseEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnSessionLostEvent notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnSessionLostEventEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnSessionLostEventEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnSuccessToConnect notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnSuccessToConnectEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToConnectEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnSuccessToHold notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnSuccessToHoldEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToHoldEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnSuccessToUnHold notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnSuccessToUnHoldEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToUnHoldEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnTryingToHold notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnTryingToHoldEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToHoldEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnTryingToUnHold notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnTryingToUnHoldEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToUnHoldEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnUnHoldCall notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnUnHoldCallEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnUnHoldCallEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnVoiceMailMsg notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnVoiceMailMsgEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnVoiceMailMsgEvent e);
+
+    /// <summary>
+    ///Delegate type for hooking up OnVoiceStreamPCM notifications.
+    ///</summary>
+    public delegate void _DZalvinorSIPUserAgentOCXEvents_OnVoiceStreamPCMEventHandler(object sender, AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnVoiceStreamPCMEvent e);
 }
 
 #pragma warning restore 1591

@@ -3117,12 +3117,12 @@ namespace MiriTra
         #region IDisposable Members
 
         /// <summary>
-        /// Calls Finalize directly, then SuppressFinalize so the garbage collector does not run the
-        /// finalizer a second time for this object.
+        /// Releases the sinks as the finalizer does, then SuppressFinalize so the garbage collector
+        /// does not run the finalizer a second time for this object.
         /// </summary>
         public void Dispose()
         {
-            this.Finalize();
+            this.Release();
             System.GC.SuppressFinalize(this);
         }
 

@@ -1,0 +1,24 @@
+Public Class StartTests
+
+    <Fact>
+    Public Sub StartShowsTheSettingsFileInTheControls()
+        Using app As New App(IO.File.ReadAllText(App.SettingsFile).Replace("EditTotalLine=2", "EditTotalLine=3").Replace("Label21=20", "Label21=7").Replace("CheckBox2=0", "CheckBox2=1").Replace("CheckG711A=1", "CheckG711A=0"))
+            Assert.Equal("5550100123", app.Find(Of TextBox)("EditAccountUserName").Text)
+            Assert.Equal("pbx.sip-provider.example", app.Find(Of TextBox)("EditAccountSIPProxy").Text)
+            Assert.Equal("3", app.Find(Of TextBox)("EditTotalLine").Text)
+            Assert.Equal("7", app.Find(Of Label)("Label21").Text)
+            Assert.True(app.Find(Of CheckBox)("CheckBox2").Checked)
+            Assert.False(app.Find(Of CheckBox)("CheckG711A").Checked)
+            Assert.True(app.Find(Of CheckBox)("CheckG711U").Checked)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OnlineWithoutALicenceIsRefused()
+        Using app As New App()
+            app.Click("BtnOnline")
+            Assert.Equal({"License Key is not valid."}, app.Messages)
+            Assert.Equal("Offline", app.Find(Of Button)("BtnOnline").Text)
+        End Using
+    End Sub
+End Class
