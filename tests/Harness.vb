@@ -46,6 +46,11 @@ Public Class App
         Return CType(Form.Controls.Find(name, True).Single(), T)
     End Function
 
+    ''' <summary>A form field that is no control in the form's tree, such as a timer.</summary>
+    Public Function Field(Of T)(name As String) As T
+        Return CType(GetType(Project.MainForm).GetField("_" & name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Form), T)
+    End Function
+
     Public Sub Click(name As String)
         Dim target As Control = Find(Of Control)(name)
         Dim method As MethodInfo = target.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic)
@@ -88,6 +93,14 @@ Public Class App
         engine.GetType().GetField("licensed", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(engine, True)
     End Sub
 
+    Public ReadOnly Property Engine As AxMiriTra.AxZalvinorSIPUserAgentOCX
+        Get
+            Return Find(Of AxMiriTra.AxZalvinorSIPUserAgentOCX)("ZalvinorSIPUserAgentOCX")
+        End Get
+    End Property
+
+    Private registeredAt As Peer
+
     ''' <summary>Points the account at the test's SIP peer and goes online, licensed.</summary>
     Public Sub GoOnline(peer As Peer, Optional register As Boolean = False)
         License()
@@ -96,8 +109,35 @@ Public Class App
         Click("BtnOnline")
     End Sub
 
+    ''' <summary>Goes online registered at the peer; returns the engine's SIP port.</summary>
+    Public Function GoOnlineRegistered(peer As Peer) As Integer
+        GoOnline(peer, True)
+        Dim register As SipMessage = peer.Expect("REGISTER")
+        peer.Reply(register, "200 OK", "Expires: 1800" & vbCrLf)
+        Assert.True(PumpUntil(Function() Log.Contains("Success to register.")))
+        registeredAt = peer
+        Return register.From.Port
+    End Function
+
+    ''' <summary>Dials the number, and the peer rings and answers; returns the INVITE.</summary>
+    Public Function Dial(peer As Peer, Optional number As String = "5550100123") As SipMessage
+        Find(Of TextBox)("EditPhoneNo").Text = number
+        Click("BtnDial")
+        Dim invite As SipMessage = peer.Expect("INVITE")
+        peer.Reply(invite, "180 Ringing")
+        peer.Reply(invite, "200 OK", "Contact: <sip:callee@127.0.0.1:" & peer.Port & ">" & vbCrLf, Peer.Answer)
+        Assert.NotNull(peer.Expect("ACK"))
+        Assert.True(PumpUntil(Function() Log.Any(Function(l) l.EndsWith("Success to connect."))), String.Join(" | ", Log.Concat(Messages)))
+        Return invite
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         If Find(Of Button)("BtnOnline").Text = "Online" Then Click("BtnOnline")
+        If registeredAt IsNot Nothing Then
+            Dim unregister As SipMessage = registeredAt.Expect("REGISTER")
+            If unregister IsNot Nothing Then registeredAt.Reply(unregister, "200 OK")
+            PumpUntil(Function() Log.Contains("Unregistered successfully."))
+        End If
         closer.Stop()
         Form.Close()
         Form.Dispose()

@@ -108,6 +108,7 @@ Partial Public Class MainForm
 
         ComboConsultLineA.Items.Clear()
         ComboConsultLineB.Items.Clear()
+        ListLines.Items.Clear()
 
         ' The per-line arrays are sized to the line count, with indexes 0 to m_nTotalLine - 1, to
         ' match the line numbers the engine uses. The loop below then resets every entry, so
@@ -131,6 +132,7 @@ Partial Public Class MainForm
             ' to engine line i.
             ComboConsultLineA.Items.Add("Line-" & CStr(i + 1))
             ComboConsultLineB.Items.Add("Line-" & CStr(i + 1))
+            ListLines.Items.Add("Line-" & CStr(i + 1) & " : IDLE")
         Next
 
         CheckLeftSpkListen.Checked = True
@@ -145,6 +147,7 @@ Partial Public Class MainForm
         RadioVCNormal.Checked = True
         ComboConsultLineA.SelectedIndex = 0
         ComboConsultLineB.SelectedIndex = 1
+        ListLines.SelectedIndex = 0
 
         m_bPlayDialTone = CheckPlayDialTone.Checked
 
@@ -797,11 +800,11 @@ Partial Public Class MainForm
         AddToStatusLog("Unregistered successfully.")
     End Sub
 
-    Private Sub ZalvinorSIPUserAgentOCX_OnTryingToUnRegister(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ZalvinorSIPUserAgentOCX_OnTryingToUnRegister(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZalvinorSIPUserAgentOCX.OnTryingToUnRegister
         AddToStatusLog("Trying to Unregister.")
     End Sub
 
-    Private Sub ZalvinorSIPUserAgentOCX_OnFailToUnRegister(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ZalvinorSIPUserAgentOCX_OnFailToUnRegister(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZalvinorSIPUserAgentOCX.OnFailToUnRegister
         AddToStatusLog("Fail to unregister.")
     End Sub
 

@@ -126,4 +126,49 @@ Partial Public Class MainForm
         ComboMyChatStatus.SelectedIndex = 0
     End Sub
 
+    ''' <summary>
+    ''' Each second while online: a line that the engine no longer reports busy is shown idle again.
+    ''' </summary>
+    Private Sub TimerTick_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerTick.Tick
+        Dim i As Integer
+        Dim idle As String
+
+        For i = 0 To ListLines.Items.Count - 1
+            idle = "Line-" & CStr(i + 1) & " : IDLE"
+            If ListLines.Items(i) <> idle And Not ZalvinorSIPUserAgentOCX.IsLineBusy(i) Then
+                ListLines.Items(i) = idle
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The test call's countdown: Label20 shows the seconds left from 30, and at 0 the call is hung up
+    ''' as HangUp does.
+    ''' </summary>
+    Private Sub startupTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles startupTimer.Tick
+        Label20.Visible = True
+        Label20.Text = Val(Label20.Text) - 1
+        If Val(Label20.Text) <= 0 Then
+            BtnHangUp_Click(BtnHangUp, e)
+        End If
+    End Sub
+
+    Private Sub ProgressTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProgressTimer.Tick
+        SpkProgBar.Value = ZalvinorSIPUserAgentOCX.GetSpkSoundLevel()
+        MicProgBar.Value = ZalvinorSIPUserAgentOCX.GetMicSoundLevel()
+    End Sub
+
+    Private Sub CheckPlayDialTone_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckPlayDialTone.CheckedChanged
+        m_bPlayDialTone = CheckPlayDialTone.Checked
+        If Not m_bPlayDialTone Then
+            StopDialTone()
+        End If
+    End Sub
+
+    Private Sub CheckPlayRingTone_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckPlayRingTone.CheckedChanged
+        If Not CheckPlayRingTone.Checked Then
+            StopTone()
+        End If
+    End Sub
+
 End Class

@@ -38,7 +38,7 @@ Partial Public Class MainForm
     ''' lpszName is a file path and hModule should be 0. Passing Nothing as the name stops whatever
     ''' sound is currently playing, which is how a looped tone is ended.
     ''' </summary>
-    Private Declare Function PlaySound Lib "winmm.dll" Alias "PlaySoundA" (ByVal lpszName As String, ByVal hModule As Int32, ByVal dwFlags As Int32) As Boolean
+    Private Declare Function PlaySound Lib "winmm.dll" Alias "PlaySoundA" (<MarshalAs(UnmanagedType.LPStr)> ByVal lpszName As String, ByVal hModule As Int32, ByVal dwFlags As Int32) As Boolean
     ''' <summary>
     ''' SND_FILENAME is above the 16-bit range, so it is declared as Int32. The Int16 flags widen
     ''' when combined with it using Or, and the total is still passed as an Int32 dwFlags.

@@ -221,6 +221,8 @@ namespace SIPUserAgentStandIn
             Socket socket = new Socket(AddressFamily.InterNetwork, SocketType.Dgram, ProtocolType.Udp);
             try
             {
+                // Mono shares addresses by default; a port in use must be refused.
+                socket.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReuseAddress, false);
                 socket.Bind(new IPEndPoint(bindToIP ? IPAddress.Parse(ip) : IPAddress.Any, port));
                 return socket;
             }
