@@ -134,6 +134,7 @@ Partial Public Class MainForm
             ComboConsultLineB.Items.Add("Line-" & CStr(i + 1))
             ListLines.Items.Add("Line-" & CStr(i + 1) & " : IDLE")
         Next
+        ListLines.SelectedIndex = 0
 
         CheckLeftSpkListen.Checked = True
         CheckRightSpkListen.Checked = True
@@ -147,7 +148,6 @@ Partial Public Class MainForm
         RadioVCNormal.Checked = True
         ComboConsultLineA.SelectedIndex = 0
         ComboConsultLineB.SelectedIndex = 1
-        ListLines.SelectedIndex = 0
 
         m_bPlayDialTone = CheckPlayDialTone.Checked
 

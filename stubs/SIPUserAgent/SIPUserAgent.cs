@@ -1181,12 +1181,12 @@ namespace SIPUserAgentStandIn
             return (int)Math.Min(w.Data.Length, w.Position + moved / align * align);
         }
 
-        /// <summary>Stops a wave where it is now, keeping what it played into a recording line.</summary>
-        void Halt(Line line)
+        /// <summary>Stops a wave where it is now (or at its end), keeping what it played into a recording line.</summary>
+        void Halt(Line line, bool atEnd = false)
         {
             Wave w = line.Wave;
             if (w == null || !w.Playing) return;
-            w.Position = Position(w);
+            w.Position = atEnd ? w.Data.Length : Position(w);
             w.Playing = false;
             if (w.Done != null) w.Done.Dispose();
             Flush(line);
@@ -1284,7 +1284,7 @@ namespace SIPUserAgentStandIn
             w.Done = After(left, () =>
             {
                 if (line.Wave != w || !w.Playing) return;
-                Halt(line);
+                Halt(line, true);
                 events.OnPlayWaveDone(lineNo);
             });
         }
