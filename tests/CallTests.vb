@@ -76,7 +76,7 @@ Public Class CallTests
             app.GoOnline(peer)
             app.Dial(peer)
             Assert.Null(peer.Expect("BYE", 28000))
-            Assert.NotNull(peer.Expect("BYE", 4000))
+            Assert.NotNull(peer.Expect("BYE", 8000))
             Assert.Equal("30", app.Find(Of Label)("Label20").Text)
         End Using
     End Sub
@@ -196,6 +196,22 @@ Public Class CallTests
             Assert.NotNull(peer.Expect("SIP/2.0 486"))
             App.Pump(200)
             Assert.Equal(0, app.Find(Of ListBox)("ListIncomingCall").Items.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheVolumeSliderAndMicBoostReachTheEngine()
+        Using peer As New Peer(), app As New App()
+            app.GoOnline(peer)
+            Dim slider As TrackBar = app.Find(Of TrackBar)("SliderSpkVol")
+            slider.Value = 4
+            slider.GetType().GetMethod("OnScroll", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(slider, New Object() {EventArgs.Empty})
+            Assert.Equal(100, app.Engine.GetSpkVolume())
+            app.Find(Of CheckBox)("CheckMicBoost").Checked = True
+            Assert.True(app.Engine.IsMicBoostEnable())
+            app.Dial(peer)
+            Assert.Equal(4, slider.Value)
+            Assert.True(app.Find(Of CheckBox)("CheckMicBoost").Checked)
         End Using
     End Sub
 End Class

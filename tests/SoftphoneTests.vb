@@ -96,4 +96,19 @@ Public Class SoftphoneTests
             Assert.Empty(app.Messages)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub AConferenceTakesTheHeldLineOffHoldAndBack()
+        Using peer As New Peer(), app As New App()
+            app.GoOnline(peer)
+            app.Dial(peer)
+            app.Dial(peer, "5550100155")
+            Dim lines As ListBox = app.Find(Of ListBox)("ListLines")
+            app.Find(Of CheckBox)("CheckStartConf").Checked = True
+            Assert.Equal({"Line-1 : BUSY", "Line-2 : BUSY"}, lines.Items.Cast(Of String)())
+            app.Find(Of CheckBox)("CheckStartConf").Checked = False
+            Assert.Equal({"Line-1 : BUSY", "Line-2 : HOLD"}, lines.Items.Cast(Of String)())
+            Assert.Empty(app.Messages)
+        End Using
+    End Sub
 End Class

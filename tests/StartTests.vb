@@ -21,4 +21,24 @@ Public Class StartTests
             Assert.Equal("Offline", app.Find(Of Button)("BtnOnline").Text)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TheHelpTabShowsItsPicturesAndTheSupportText()
+        Using app As New App()
+            Assert.NotNull(app.Find(Of PictureBox)("PictureBox1").Image)
+            Assert.NotNull(app.Find(Of PictureBox)("PictureBox2").Image)
+            Assert.StartsWith("Technical Support", app.Find(Of TextBox)("TextBox2").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClearEmptiesTheStatusLog()
+        Using app As New App()
+            app.Find(Of TextBox)("EditAccountSIPProxy").Text = "127.0.0.1"
+            app.Click("PingCmd")
+            Assert.NotEmpty(app.Log)
+            app.Click("BtnClearLog")
+            Assert.Empty(app.Log)
+        End Using
+    End Sub
 End Class
