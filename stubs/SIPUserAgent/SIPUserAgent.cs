@@ -42,7 +42,7 @@ namespace SIPUserAgentStandIn
         /// <summary>A call's dialog: what in-dialog requests need.</summary>
         sealed class Dialog
         {
-            public string CallId, LocalTag, RemoteTag, LocalUri, RemoteUri, Target;
+            public string CallId, LocalTag, RemoteTag, RemoteUri, Target;
             public int CSeq;
         }
 
@@ -62,7 +62,7 @@ namespace SIPUserAgentStandIn
         /// <summary>A parsed SIP request or response.</summary>
         sealed class Message
         {
-            public string First, Method, Uri, Reason, Body = "";
+            public string Method, Uri, Reason, Body = "";
             public int Status;
             public List<KeyValuePair<string, string>> Headers = new List<KeyValuePair<string, string>>();
             public IPEndPoint From;
@@ -77,7 +77,7 @@ namespace SIPUserAgentStandIn
                 int split = text.IndexOf("\r\n\r\n", StringComparison.Ordinal);
                 string head = split < 0 ? text : text.Substring(0, split);
                 string[] lines = head.Split(new[] { "\r\n" }, StringSplitOptions.None);
-                Message m = new Message { First = lines[0], From = from, Body = split < 0 ? "" : text.Substring(split + 4) };
+                Message m = new Message { From = from, Body = split < 0 ? "" : text.Substring(split + 4) };
                 string[] parts = lines[0].Split(new[] { ' ' }, 3);
                 if (parts.Length < 3) return null;
                 if (parts[0].StartsWith("SIP/", StringComparison.Ordinal))
@@ -751,7 +751,7 @@ namespace SIPUserAgentStandIn
             t.ContentType = "application/sdp";
             line.State = CallState.Calling;
             line.Cancelled = false;
-            line.Dialog = new Dialog { CallId = t.CallId, LocalTag = t.FromTag, LocalUri = MyUri, RemoteUri = target, Target = target, CSeq = 1 };
+            line.Dialog = new Dialog { CallId = t.CallId, LocalTag = t.FromTag, RemoteUri = target, Target = target, CSeq = 1 };
             line.Invite = t;
             t.Provisional = response =>
             {
@@ -849,7 +849,7 @@ namespace SIPUserAgentStandIn
             Respond(invite, 200, "OK", "", tag, Sdp(line, answer.Count > 0 ? answer : codecs));
             int cseq;
             int.TryParse((invite["CSeq"] ?? "0").Split(' ')[0], out cseq);
-            line.Dialog = new Dialog { CallId = callId, LocalTag = tag, RemoteTag = Tag(invite["From"]), LocalUri = UriIn(invite["To"]), RemoteUri = UriIn(invite["From"]), Target = UriIn(invite["Contact"]) ?? UriIn(invite["From"]), CSeq = cseq + 100 };
+            line.Dialog = new Dialog { CallId = callId, LocalTag = tag, RemoteTag = Tag(invite["From"]), RemoteUri = UriIn(invite["From"]), Target = UriIn(invite["Contact"]) ?? UriIn(invite["From"]), CSeq = cseq + 100 };
             line.State = CallState.Connected;
             Post(() => events.OnSuccessToConnect(lineNo, ip, port));
             return true;
