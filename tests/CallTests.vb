@@ -56,6 +56,29 @@ Public Class CallTests
     End Sub
 
     <Fact>
+    Public Sub HangUpWhileRingingCancelsTheInvite()
+        Using peer As New Peer(), app As New App()
+            app.GoOnline(peer)
+            app.Find(Of TextBox)("EditPhoneNo").Text = "5550100123"
+            app.Click("BtnDial")
+            Dim invite As SipMessage = peer.Expect("INVITE")
+            peer.Reply(invite, "180 Ringing")
+            App.Pump(100)
+            app.Click("BtnHangUp")
+            Dim cancel As SipMessage = peer.Expect("CANCEL")
+            Assert.Equal(invite("Via"), cancel("Via"))
+            Assert.Equal(invite("From"), cancel("From"))
+            Assert.Equal("1 CANCEL", cancel("CSeq"))
+            peer.Reply(cancel, "200 OK")
+            peer.Reply(invite, "487 Request Terminated")
+            Assert.NotNull(peer.Expect("ACK"))
+            App.Pump(200)
+            Assert.DoesNotContain("Line- 1: Response: Request Terminated", app.Log)
+            Assert.False(app.Engine.IsLineBusy(0))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheFarEndHangingUpIsLoggedAndStopsTheCountdown()
         Using peer As New Peer(), app As New App()
             app.GoOnline(peer)

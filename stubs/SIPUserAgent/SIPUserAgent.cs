@@ -388,11 +388,14 @@ namespace SIPUserAgentStandIn
             get { return "Contact: <sip:" + user + "@" + myIP + ":" + sipPort + ">\r\n"; }
         }
 
-        /// <summary>Sends a request of a transaction, with the digest answer once it is challenged.</summary>
-        string SendRequest(Transaction t, Message challenge)
+        /// <summary>
+        /// Sends a request of a transaction, with the digest answer once it is challenged. A CANCEL
+        /// takes the branch of the INVITE it cancels; like an ACK, it waits for no answer.
+        /// </summary>
+        string SendRequest(Transaction t, Message challenge, string branch = null)
         {
-            string branch = "z9hG4bK" + NewTag();
-            if (t.Method != "ACK") transactions[branch] = t;
+            branch = branch ?? "z9hG4bK" + NewTag();
+            if (t.Method != "ACK" && t.Method != "CANCEL") transactions[branch] = t;
             StringBuilder b = new StringBuilder();
             b.Append(t.Method).Append(' ').Append(t.Uri).Append(" SIP/2.0\r\n");
             b.Append(Via(branch));
@@ -520,7 +523,7 @@ namespace SIPUserAgentStandIn
                     return;
                 }
                 transactions.Remove(branch);
-                if ((m.Status == 401 || m.Status == 407) && !t.Authorized && t.Method != "CANCEL")
+                if ((m.Status == 401 || m.Status == 407) && !t.Authorized)
                 {
                     if (t.Method == "INVITE") SendAck(t, m, t.Uri);
                     t.Authorized = true;
@@ -812,11 +815,7 @@ namespace SIPUserAgentStandIn
             Transaction invite = line.Invite;
             if (invite == null || !transactions.ContainsKey(line.InviteBranch)) return;
             line.Cancelled = true;
-            StringBuilder b = new StringBuilder("CANCEL " + invite.Uri + " SIP/2.0\r\n");
-            b.Append(Via(line.InviteBranch)).Append("Max-Forwards: 70\r\n");
-            b.Append("From: <").Append(MyUri).Append(">;tag=").Append(invite.FromTag).Append("\r\n");
-            b.Append("To: <").Append(invite.Uri).Append(">\r\nCall-ID: ").Append(invite.CallId).Append("\r\nCSeq: ").Append(invite.CSeq).Append(" CANCEL\r\nContent-Length: 0\r\n\r\n");
-            Send(sip, b.ToString(), proxy);
+            SendRequest(new Transaction { Method = "CANCEL", Uri = invite.Uri, CallId = invite.CallId, FromTag = invite.FromTag, CSeq = invite.CSeq, Socket = sip }, null, line.InviteBranch);
         }
 
         public bool Disconnect(int lineNo)
