@@ -31,24 +31,42 @@ Public Class ToolTests
         End Using
     End Sub
 
+    <System.Runtime.InteropServices.DllImport("libc")>
+    Private Shared Function dup(fd As Integer) As Integer
+    End Function
+
+    <System.Runtime.InteropServices.DllImport("libc")>
+    Private Shared Function dup2(fd As Integer, target As Integer) As Integer
+    End Function
+
+    ''' <summary>
+    ''' The six buttons start the project's own stand-ins in stubs/bin, put on PATH as the start
+    ''' command does; what the stand-ins write to the inherited stderr goes to a file meanwhile.
+    ''' </summary>
     <Fact>
-    Public Sub ALauncherStartsItsProgramByName()
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "launchers-" & Guid.NewGuid().ToString("N"))
-        IO.Directory.CreateDirectory(folder)
-        Dim asked As String = IO.Path.Combine(folder, "asked")
-        IO.File.WriteAllText(IO.Path.Combine(folder, "control.exe"), "#!/bin/sh" & vbLf & "echo ""$@"" >> " & asked & vbLf)
-        Diagnostics.Process.Start("chmod", "+x " & IO.Path.Combine(folder, "control.exe")).WaitForExit()
+    Public Sub TheToolButtonsStartTheirProgramsByName()
+        Dim standIns As String = IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(ToolTests).Assembly.Location), "..", "..", "..", "..", "stubs", "bin"))
+        Dim said As String = IO.Path.GetTempFileName()
         Dim path As String = Environment.GetEnvironmentVariable("PATH")
-        Environment.SetEnvironmentVariable("PATH", folder & ":" & path)
+        Dim stderr As Integer = dup(2)
+        Using file As New IO.FileStream(said, IO.FileMode.Append)
+            dup2(CInt(file.SafeFileHandle.DangerousGetHandle()), 2)
+        End Using
+        Environment.SetEnvironmentVariable("PATH", standIns & ":" & path)
         Try
             Using app As New App()
-                app.Click("audioDevices")
-                Assert.True(App.PumpUntil(Function() IO.File.Exists(asked) AndAlso IO.File.ReadAllText(asked).Contains("mmsys.cpl")))
-                app.Click("Button4")
-                Assert.True(App.PumpUntil(Function() IO.File.ReadAllText(asked).Contains("firewall.cpl")))
+                For Each button As String In {"Button5", "SpeedTestCmd", "Button3", "Button4", "audioDevices", "controlCmd"}
+                    app.Click(button)
+                Next
+                Dim expected As String() = {"msinfo32.exe: asked to open System Information", "explorer.exe: asked to open https://www.speedtest.net/",
+                    "UserAccountControlSettings.exe: asked to open the User Account Control settings", "control.exe: asked to open firewall.cpl",
+                    "control.exe: asked to open mmsys.cpl", "control.exe: asked to open the Control Panel"}
+                Assert.True(App.PumpUntil(Function() expected.All(Function(line) IO.File.ReadAllLines(said).Contains(line))), IO.File.ReadAllText(said))
+                Assert.True(app.Form.Visible)
             End Using
         Finally
             Environment.SetEnvironmentVariable("PATH", path)
+            dup2(stderr, 2)
         End Try
     End Sub
 
