@@ -61,7 +61,7 @@ Public Class ToolTests
                 Dim expected As String() = {"msinfo32.exe: asked to open System Information", "explorer.exe: asked to open https://www.speedtest.net/",
                     "UserAccountControlSettings.exe: asked to open the User Account Control settings", "control.exe: asked to open firewall.cpl",
                     "control.exe: asked to open mmsys.cpl", "control.exe: asked to open the Control Panel"}
-                Assert.True(App.PumpUntil(Function() expected.All(Function(line) IO.File.ReadAllLines(said).Contains(line))), IO.File.ReadAllText(said))
+                Assert.True(App.PumpUntil(Function() Not expected.Except(IO.File.ReadAllLines(said)).Any()), IO.File.ReadAllText(said))
                 Assert.True(app.Form.Visible)
             End Using
         Finally
