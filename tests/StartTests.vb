@@ -23,6 +23,20 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub AnEmptyLineCountIsRefusedAndOneLineGoesOnline()
+        Using peer As New Peer(), app As New App()
+            app.Find(Of TextBox)("EditTotalLine").Text = ""
+            app.GoOnline(peer)
+            Assert.Equal({"Total number of lines must be greater than 0."}, app.Messages)
+            Assert.Equal("Offline", app.Find(Of Button)("BtnOnline").Text)
+            app.Find(Of TextBox)("EditTotalLine").Text = "1"
+            app.Click("BtnOnline")
+            Assert.Equal("Online", app.Find(Of Button)("BtnOnline").Text)
+            Assert.Equal({"Line-1 : IDLE"}, app.Find(Of ListBox)("ListLines").Items.Cast(Of String)())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheHelpTabShowsItsPicturesAndTheSupportText()
         Using app As New App()
             Assert.NotNull(app.Find(Of PictureBox)("PictureBox1").Image)

@@ -2401,34 +2401,39 @@ namespace AxMiriTra {
         /// event on.
         /// </summary>
         internal void RaiseOnOnIncomingDiagnostic(object sender, _DZalvinorSIPUserAgentOCXEvents_OnIncomingDiagnosticEvent e) {
-            if ((this.onIncomingDiagnosticEventHandler != null)) {
+            _DZalvinorSIPUserAgentOCXEvents_OnIncomingDiagnosticEventHandler handler = this.onIncomingDiagnosticEventHandler;
+            if ((handler != null)) {
                 // Handlers run in subscription order. An exception from one handler stops the rest
                 // and propagates back into the event delivery.
-                this.onIncomingDiagnosticEventHandler(sender, e);
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnOutgoingDiagnostic(object sender, _DZalvinorSIPUserAgentOCXEvents_OnOutgoingDiagnosticEvent e) {
-            if ((this.onOutgoingDiagnosticEventHandler != null)) {
-                this.onOutgoingDiagnosticEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnOutgoingDiagnosticEventHandler handler = this.onOutgoingDiagnosticEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnDTMFDigit(object sender, _DZalvinorSIPUserAgentOCXEvents_OnDTMFDigitEvent e) {
-            if ((this.onDTMFDigitEventHandler != null)) {
-                this.onDTMFDigitEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnDTMFDigitEventHandler handler = this.onDTMFDigitEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnPlayWaveDone(object sender, _DZalvinorSIPUserAgentOCXEvents_OnPlayWaveDoneEvent e) {
-            if ((this.onPlayWaveDoneEventHandler != null)) {
-                this.onPlayWaveDoneEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnPlayWaveDoneEventHandler handler = this.onPlayWaveDoneEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnMsgNOTIFY(object sender, _DZalvinorSIPUserAgentOCXEvents_OnMsgNOTIFYEvent e) {
-            if ((this.onMsgNOTIFYEventHandler != null)) {
-                this.onMsgNOTIFYEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnMsgNOTIFYEventHandler handler = this.onMsgNOTIFYEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
@@ -2436,248 +2441,289 @@ namespace AxMiriTra {
         /// The registration relays pass the EventArgs they receive unchanged to subscribers.
         /// </summary>
         internal void RaiseOnOnTryingToUnRegister(object sender, System.EventArgs e) {
-            if ((this.onTryingToUnRegisterEventHandler != null)) {
-                this.onTryingToUnRegisterEventHandler(sender, e);
+            System.EventHandler handler = this.onTryingToUnRegisterEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnFailToUnRegister(object sender, System.EventArgs e) {
-            if ((this.onFailToUnRegisterEventHandler != null)) {
-                this.onFailToUnRegisterEventHandler(sender, e);
+            System.EventHandler handler = this.onFailToUnRegisterEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnSuccessToUnRegister(object sender, System.EventArgs e) {
-            if ((this.onSuccessToUnRegisterEventHandler != null)) {
-                this.onSuccessToUnRegisterEventHandler(sender, e);
+            System.EventHandler handler = this.onSuccessToUnRegisterEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnTryingToRegister(object sender, System.EventArgs e) {
-            if ((this.onTryingToRegisterEventHandler != null)) {
-                this.onTryingToRegisterEventHandler(sender, e);
+            System.EventHandler handler = this.onTryingToRegisterEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnFailToRegister(object sender, System.EventArgs e) {
-            if ((this.onFailToRegisterEventHandler != null)) {
-                this.onFailToRegisterEventHandler(sender, e);
+            System.EventHandler handler = this.onFailToRegisterEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnSuccessToRegister(object sender, System.EventArgs e) {
-            if ((this.onSuccessToRegisterEventHandler != null)) {
-                this.onSuccessToRegisterEventHandler(sender, e);
+            System.EventHandler handler = this.onSuccessToRegisterEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnFailToConnect(object sender, _DZalvinorSIPUserAgentOCXEvents_OnFailToConnectEvent e) {
-            if ((this.onFailToConnectEventHandler != null)) {
-                this.onFailToConnectEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnFailToConnectEventHandler handler = this.onFailToConnectEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnConnecting(object sender, _DZalvinorSIPUserAgentOCXEvents_OnConnectingEvent e) {
-            if ((this.onConnectingEventHandler != null)) {
-                this.onConnectingEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnConnectingEventHandler handler = this.onConnectingEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnIncomingCallRingingStart(object sender, _DZalvinorSIPUserAgentOCXEvents_OnIncomingCallRingingStartEvent e) {
-            if ((this.onIncomingCallRingingStartEventHandler != null)) {
-                this.onIncomingCallRingingStartEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnIncomingCallRingingStartEventHandler handler = this.onIncomingCallRingingStartEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnIncomingCallRingingStop(object sender, _DZalvinorSIPUserAgentOCXEvents_OnIncomingCallRingingStopEvent e) {
-            if ((this.onIncomingCallRingingStopEventHandler != null)) {
-                this.onIncomingCallRingingStopEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnIncomingCallRingingStopEventHandler handler = this.onIncomingCallRingingStopEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnDisconnectCall(object sender, _DZalvinorSIPUserAgentOCXEvents_OnDisconnectCallEvent e) {
-            if ((this.onDisconnectCallEventHandler != null)) {
-                this.onDisconnectCallEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnDisconnectCallEventHandler handler = this.onDisconnectCallEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnCallTransferAccepted(object sender, _DZalvinorSIPUserAgentOCXEvents_OnCallTransferAcceptedEvent e) {
-            if ((this.onCallTransferAcceptedEventHandler != null)) {
-                this.onCallTransferAcceptedEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnCallTransferAcceptedEventHandler handler = this.onCallTransferAcceptedEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnProvisionalResponse(object sender, _DZalvinorSIPUserAgentOCXEvents_OnProvisionalResponseEvent e) {
-            if ((this.onProvisionalResponseEventHandler != null)) {
-                this.onProvisionalResponseEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnProvisionalResponseEventHandler handler = this.onProvisionalResponseEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnRedirectionResponse(object sender, _DZalvinorSIPUserAgentOCXEvents_OnRedirectionResponseEvent e) {
-            if ((this.onRedirectionResponseEventHandler != null)) {
-                this.onRedirectionResponseEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnRedirectionResponseEventHandler handler = this.onRedirectionResponseEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnRequestFailureResponse(object sender, _DZalvinorSIPUserAgentOCXEvents_OnRequestFailureResponseEvent e) {
-            if ((this.onRequestFailureResponseEventHandler != null)) {
-                this.onRequestFailureResponseEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnRequestFailureResponseEventHandler handler = this.onRequestFailureResponseEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnServerFailureResponse(object sender, _DZalvinorSIPUserAgentOCXEvents_OnServerFailureResponseEvent e) {
-            if ((this.onServerFailureResponseEventHandler != null)) {
-                this.onServerFailureResponseEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnServerFailureResponseEventHandler handler = this.onServerFailureResponseEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnGeneralFailureResponse(object sender, _DZalvinorSIPUserAgentOCXEvents_OnGeneralFailureResponseEvent e) {
-            if ((this.onGeneralFailureResponseEventHandler != null)) {
-                this.onGeneralFailureResponseEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnGeneralFailureResponseEventHandler handler = this.onGeneralFailureResponseEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnSuccessToConnect(object sender, _DZalvinorSIPUserAgentOCXEvents_OnSuccessToConnectEvent e) {
-            if ((this.onSuccessToConnectEventHandler != null)) {
-                this.onSuccessToConnectEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnSuccessToConnectEventHandler handler = this.onSuccessToConnectEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnIncomingCall(object sender, _DZalvinorSIPUserAgentOCXEvents_OnIncomingCallEvent e) {
-            if ((this.onIncomingCallEventHandler != null)) {
-                this.onIncomingCallEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnIncomingCallEventHandler handler = this.onIncomingCallEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnVoiceMailMsg(object sender, _DZalvinorSIPUserAgentOCXEvents_OnVoiceMailMsgEvent e) {
-            if ((this.onVoiceMailMsgEventHandler != null)) {
-                this.onVoiceMailMsgEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnVoiceMailMsgEventHandler handler = this.onVoiceMailMsgEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnTryingToReRegister(object sender, System.EventArgs e) {
-            if ((this.onTryingToReRegisterEventHandler != null)) {
-                this.onTryingToReRegisterEventHandler(sender, e);
+            System.EventHandler handler = this.onTryingToReRegisterEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnFailToReRegister(object sender, System.EventArgs e) {
-            if ((this.onFailToReRegisterEventHandler != null)) {
-                this.onFailToReRegisterEventHandler(sender, e);
+            System.EventHandler handler = this.onFailToReRegisterEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnSuccessToReRegister(object sender, System.EventArgs e) {
-            if ((this.onSuccessToReRegisterEventHandler != null)) {
-                this.onSuccessToReRegisterEventHandler(sender, e);
+            System.EventHandler handler = this.onSuccessToReRegisterEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnFailToTransfer(object sender, _DZalvinorSIPUserAgentOCXEvents_OnFailToTransferEvent e) {
-            if ((this.onFailToTransferEventHandler != null)) {
-                this.onFailToTransferEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnFailToTransferEventHandler handler = this.onFailToTransferEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnFailToRegisterEx(object sender, _DZalvinorSIPUserAgentOCXEvents_OnFailToRegisterExEvent e) {
-            if ((this.onFailToRegisterExEventHandler != null)) {
-                this.onFailToRegisterExEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnFailToRegisterExEventHandler handler = this.onFailToRegisterExEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnFailToReRegisterEx(object sender, _DZalvinorSIPUserAgentOCXEvents_OnFailToReRegisterExEvent e) {
-            if ((this.onFailToReRegisterExEventHandler != null)) {
-                this.onFailToReRegisterExEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnFailToReRegisterExEventHandler handler = this.onFailToReRegisterExEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnSessionLostEvent(object sender, _DZalvinorSIPUserAgentOCXEvents_OnSessionLostEventEvent e) {
-            if ((this.onSessionLostEventEventHandler != null)) {
-                this.onSessionLostEventEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnSessionLostEventEventHandler handler = this.onSessionLostEventEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnSuccessToHold(object sender, _DZalvinorSIPUserAgentOCXEvents_OnSuccessToHoldEvent e) {
-            if ((this.onSuccessToHoldEventHandler != null)) {
-                this.onSuccessToHoldEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnSuccessToHoldEventHandler handler = this.onSuccessToHoldEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnTryingToHold(object sender, _DZalvinorSIPUserAgentOCXEvents_OnTryingToHoldEvent e) {
-            if ((this.onTryingToHoldEventHandler != null)) {
-                this.onTryingToHoldEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnTryingToHoldEventHandler handler = this.onTryingToHoldEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnFailToHold(object sender, _DZalvinorSIPUserAgentOCXEvents_OnFailToHoldEvent e) {
-            if ((this.onFailToHoldEventHandler != null)) {
-                this.onFailToHoldEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnFailToHoldEventHandler handler = this.onFailToHoldEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnSuccessToUnHold(object sender, _DZalvinorSIPUserAgentOCXEvents_OnSuccessToUnHoldEvent e) {
-            if ((this.onSuccessToUnHoldEventHandler != null)) {
-                this.onSuccessToUnHoldEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnSuccessToUnHoldEventHandler handler = this.onSuccessToUnHoldEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnTryingToUnHold(object sender, _DZalvinorSIPUserAgentOCXEvents_OnTryingToUnHoldEvent e) {
-            if ((this.onTryingToUnHoldEventHandler != null)) {
-                this.onTryingToUnHoldEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnTryingToUnHoldEventHandler handler = this.onTryingToUnHoldEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnFailToUnHold(object sender, _DZalvinorSIPUserAgentOCXEvents_OnFailToUnHoldEvent e) {
-            if ((this.onFailToUnHoldEventHandler != null)) {
-                this.onFailToUnHoldEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnFailToUnHoldEventHandler handler = this.onFailToUnHoldEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnChatContactStatus(object sender, _DZalvinorSIPUserAgentOCXEvents_OnChatContactStatusEvent e) {
-            if ((this.onChatContactStatusEventHandler != null)) {
-                this.onChatContactStatusEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnChatContactStatusEventHandler handler = this.onChatContactStatusEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnChatSendMsgTextSuccess(object sender, _DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTextSuccessEvent e) {
-            if ((this.onChatSendMsgTextSuccessEventHandler != null)) {
-                this.onChatSendMsgTextSuccessEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTextSuccessEventHandler handler = this.onChatSendMsgTextSuccessEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnChatSendMsgTextFail(object sender, _DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTextFailEvent e) {
-            if ((this.onChatSendMsgTextFailEventHandler != null)) {
-                this.onChatSendMsgTextFailEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTextFailEventHandler handler = this.onChatSendMsgTextFailEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnChatSendMsgTypingSuccess(object sender, _DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTypingSuccessEvent e) {
-            if ((this.onChatSendMsgTypingSuccessEventHandler != null)) {
-                this.onChatSendMsgTypingSuccessEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTypingSuccessEventHandler handler = this.onChatSendMsgTypingSuccessEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnChatSendMsgTypingFail(object sender, _DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTypingFailEvent e) {
-            if ((this.onChatSendMsgTypingFailEventHandler != null)) {
-                this.onChatSendMsgTypingFailEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTypingFailEventHandler handler = this.onChatSendMsgTypingFailEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnChatRecvMsgText(object sender, _DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTextEvent e) {
-            if ((this.onChatRecvMsgTextEventHandler != null)) {
-                this.onChatRecvMsgTextEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTextEventHandler handler = this.onChatRecvMsgTextEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnChatRecvMsgTypingStart(object sender, _DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTypingStartEvent e) {
-            if ((this.onChatRecvMsgTypingStartEventHandler != null)) {
-                this.onChatRecvMsgTypingStartEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTypingStartEventHandler handler = this.onChatRecvMsgTypingStartEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnChatRecvMsgTypingStop(object sender, _DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTypingStopEvent e) {
-            if ((this.onChatRecvMsgTypingStopEventHandler != null)) {
-                this.onChatRecvMsgTypingStopEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTypingStopEventHandler handler = this.onChatRecvMsgTypingStopEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
@@ -2686,26 +2732,30 @@ namespace AxMiriTra {
         /// quickly.
         /// </summary>
         internal void RaiseOnOnVoiceStreamPCM(object sender, _DZalvinorSIPUserAgentOCXEvents_OnVoiceStreamPCMEvent e) {
-            if ((this.onVoiceStreamPCMEventHandler != null)) {
-                this.onVoiceStreamPCMEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnVoiceStreamPCMEventHandler handler = this.onVoiceStreamPCMEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnDetectedAMD(object sender, _DZalvinorSIPUserAgentOCXEvents_OnDetectedAMDEvent e) {
-            if ((this.onDetectedAMDEventHandler != null)) {
-                this.onDetectedAMDEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnDetectedAMDEventHandler handler = this.onDetectedAMDEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnHoldCall(object sender, _DZalvinorSIPUserAgentOCXEvents_OnHoldCallEvent e) {
-            if ((this.onHoldCallEventHandler != null)) {
-                this.onHoldCallEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnHoldCallEventHandler handler = this.onHoldCallEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
         
         internal void RaiseOnOnUnHoldCall(object sender, _DZalvinorSIPUserAgentOCXEvents_OnUnHoldCallEvent e) {
-            if ((this.onUnHoldCallEventHandler != null)) {
-                this.onUnHoldCallEventHandler(sender, e);
+            _DZalvinorSIPUserAgentOCXEvents_OnUnHoldCallEventHandler handler = this.onUnHoldCallEventHandler;
+            if ((handler != null)) {
+                handler(sender, e);
             }
         }
     }

@@ -39,7 +39,8 @@ Partial Public Class MainForm
         End If
 
         'Must be in offline mode
-        m_nTotalLine = Convert.ToInt32(EditTotalLine.Text)
+        ' Text that is no whole number gives 0, which the check below refuses.
+        Integer.TryParse(EditTotalLine.Text, m_nTotalLine)
 
         If m_nTotalLine <= 0 Then
             MsgBox("Total number of lines must be greater than 0.")
@@ -147,7 +148,7 @@ Partial Public Class MainForm
         EditForwardCallPhoneNo.Text = ""
         RadioVCNormal.Checked = True
         ComboConsultLineA.SelectedIndex = 0
-        ComboConsultLineB.SelectedIndex = 1
+        ComboConsultLineB.SelectedIndex = Math.Min(1, m_nTotalLine - 1)
 
         m_bPlayDialTone = CheckPlayDialTone.Checked
 
@@ -332,7 +333,7 @@ Partial Public Class MainForm
         startupTimer.Enabled = False
         Label20.Visible = False
         Label20.Text = "30"
-        ListStatusLog.Items.Add("Line- 1: Call Disconnected")
+        If bRet Then ListStatusLog.Items.Add("Line-" & Str(nLine + 1) & ": Call Disconnected")
     End Sub
     Private Sub BtnResetRecordingBuffer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnResetRecordingBuffer.Click
         Dim nLine As Integer
