@@ -75,7 +75,7 @@ namespace MiriTra
   /// arguments in the same order the control supplied them; otherwise the event is dropped. Nothing
   /// is queued or replayed for a handler attached later.
   /// </summary>
-  public void OnIncomingDiagnostic(string a, string b, int c)
+  public void OnIncomingDiagnostic(string msgSIP, string fromIP, int fromPort)
   {
    // The null check and the call read the field twice. If another thread clears the field between
    // the two reads, the call can throw. Copying the field to a local before checking keeps the
@@ -84,46 +84,46 @@ namespace MiriTra
    {
     // An exception thrown by the handler is not caught here, so it goes back through the interop
     // call to the control that raised the event.
-    m_OnIncomingDiagnosticDelegate(a, b, c);
+    m_OnIncomingDiagnosticDelegate(msgSIP, fromIP, fromPort);
     // This return is the last statement in the method, so removing it changes nothing. It is
     // repeated in every event method.
     return;
    }
   }
-  public void OnOutgoingDiagnostic(string a, string b, int c)
+  public void OnOutgoingDiagnostic(string msgSIP, string toIP, int toPort)
   {
    if(m_OnOutgoingDiagnosticDelegate != null)
    {
-    m_OnOutgoingDiagnosticDelegate(a, b, c);
+    m_OnOutgoingDiagnosticDelegate(msgSIP, toIP, toPort);
     return;
    }
   }
   /// <summary>
-  /// Argument names carry no meaning; only their position and type are fixed by the event
-  /// interface. A change to the order or types in any method signature must be made to the
-  /// interface and the delegate type as well.
+  /// Argument names follow the event interface; only their position and type are fixed by it. A
+  /// change to the order or types in any method signature must be made to the interface and the
+  /// delegate type as well.
   /// </summary>
-  public void OnDTMFDigit(int a, string b)
+  public void OnDTMFDigit(int lineNo, string digit)
   {
    if(m_OnDTMFDigitDelegate != null)
    {
-    m_OnDTMFDigitDelegate(a, b);
+    m_OnDTMFDigitDelegate(lineNo, digit);
     return;
    }
   }
-  public void OnPlayWaveDone(int a)
+  public void OnPlayWaveDone(int lineNo)
   {
    if(m_OnPlayWaveDoneDelegate != null)
    {
-    m_OnPlayWaveDoneDelegate(a);
+    m_OnPlayWaveDoneDelegate(lineNo);
     return;
    }
   }
-  public void OnMsgNOTIFY(string a)
+  public void OnMsgNOTIFY(string msg)
   {
    if(m_OnMsgNOTIFYDelegate != null)
    {
-    m_OnMsgNOTIFYDelegate(a);
+    m_OnMsgNOTIFYDelegate(msg);
     return;
    }
   }
@@ -179,51 +179,51 @@ namespace MiriTra
     return;
    }
   }
-  public void OnFailToConnect(int a)
+  public void OnFailToConnect(int lineNo)
   {
    if(m_OnFailToConnectDelegate != null)
    {
-    m_OnFailToConnectDelegate(a);
+    m_OnFailToConnectDelegate(lineNo);
     return;
    }
   }
-  public void OnConnecting(int a)
+  public void OnConnecting(int lineNo)
   {
    if(m_OnConnectingDelegate != null)
    {
-    m_OnConnectingDelegate(a);
+    m_OnConnectingDelegate(lineNo);
     return;
    }
   }
-  public void OnIncomingCallRingingStart(string a)
+  public void OnIncomingCallRingingStart(string callId)
   {
    if(m_OnIncomingCallRingingStartDelegate != null)
    {
-    m_OnIncomingCallRingingStartDelegate(a);
+    m_OnIncomingCallRingingStartDelegate(callId);
     return;
    }
   }
-  public void OnIncomingCallRingingStop(string a)
+  public void OnIncomingCallRingingStop(string callId)
   {
    if(m_OnIncomingCallRingingStopDelegate != null)
    {
-    m_OnIncomingCallRingingStopDelegate(a);
+    m_OnIncomingCallRingingStopDelegate(callId);
     return;
    }
   }
-  public void OnDisconnectCall(int a)
+  public void OnDisconnectCall(int lineNo)
   {
    if(m_OnDisconnectCallDelegate != null)
    {
-    m_OnDisconnectCallDelegate(a);
+    m_OnDisconnectCallDelegate(lineNo);
     return;
    }
   }
-  public void OnCallTransferAccepted(int a)
+  public void OnCallTransferAccepted(int lineNo)
   {
    if(m_OnCallTransferAcceptedDelegate != null)
    {
-    m_OnCallTransferAcceptedDelegate(a);
+    m_OnCallTransferAcceptedDelegate(lineNo);
     return;
    }
   }
@@ -232,59 +232,59 @@ namespace MiriTra
   /// redirection event has one extra string, so its handlers are not interchangeable with the
   /// others.
   /// </summary>
-  public void OnProvisionalResponse(int a, int b, string c)
+  public void OnProvisionalResponse(int lineNo, int statusCode, string reasonPhrase)
   {
    if(m_OnProvisionalResponseDelegate != null)
    {
-    m_OnProvisionalResponseDelegate(a, b, c);
+    m_OnProvisionalResponseDelegate(lineNo, statusCode, reasonPhrase);
     return;
    }
   }
-  public void OnRedirectionResponse(int a, int b, string c, string d)
+  public void OnRedirectionResponse(int lineNo, int statusCode, string reasonPhrase, string contact)
   {
    if(m_OnRedirectionResponseDelegate != null)
    {
-    m_OnRedirectionResponseDelegate(a, b, c, d);
+    m_OnRedirectionResponseDelegate(lineNo, statusCode, reasonPhrase, contact);
     return;
    }
   }
-  public void OnRequestFailureResponse(int a, int b, string c)
+  public void OnRequestFailureResponse(int lineNo, int statusCode, string reasonPhrase)
   {
    if(m_OnRequestFailureResponseDelegate != null)
    {
-    m_OnRequestFailureResponseDelegate(a, b, c);
+    m_OnRequestFailureResponseDelegate(lineNo, statusCode, reasonPhrase);
     return;
    }
   }
-  public void OnServerFailureResponse(int a, int b, string c)
+  public void OnServerFailureResponse(int lineNo, int statusCode, string reasonPhrase)
   {
    if(m_OnServerFailureResponseDelegate != null)
    {
-    m_OnServerFailureResponseDelegate(a, b, c);
+    m_OnServerFailureResponseDelegate(lineNo, statusCode, reasonPhrase);
     return;
    }
   }
-  public void OnGeneralFailureResponse(int a, int b, string c)
+  public void OnGeneralFailureResponse(int lineNo, int statusCode, string reasonPhrase)
   {
    if(m_OnGeneralFailureResponseDelegate != null)
    {
-    m_OnGeneralFailureResponseDelegate(a, b, c);
+    m_OnGeneralFailureResponseDelegate(lineNo, statusCode, reasonPhrase);
     return;
    }
   }
-  public void OnSuccessToConnect(int a, string b, int c)
+  public void OnSuccessToConnect(int lineNo, string toRTPIP, int toRTPPort)
   {
    if(m_OnSuccessToConnectDelegate != null)
    {
-    m_OnSuccessToConnectDelegate(a, b, c);
+    m_OnSuccessToConnectDelegate(lineNo, toRTPIP, toRTPPort);
     return;
    }
   }
-  public void OnIncomingCall(string a, string b, string c, string d, string e)
+  public void OnIncomingCall(string callId, string displayName, string userName, string fromURI, string toURI)
   {
    if(m_OnIncomingCallDelegate != null)
    {
-    m_OnIncomingCallDelegate(a, b, c, d, e);
+    m_OnIncomingCallDelegate(callId, displayName, userName, fromURI, toURI);
     return;
    }
   }
@@ -292,11 +292,11 @@ namespace MiriTra
   /// This is the only event that takes six arguments, and it starts with a bool. The delegate type
   /// has to match this exact sequence, or the handler cannot be assigned.
   /// </summary>
-  public void OnVoiceMailMsg(bool a, int b, int c, int d, int e, string f)
+  public void OnVoiceMailMsg(bool isMsgWaiting, int newMsgCount, int oldMsgCount, int newUrgentMsgCount, int oldUrgentMsgCount, string msgAccount)
   {
    if(m_OnVoiceMailMsgDelegate != null)
    {
-    m_OnVoiceMailMsgDelegate(a, b, c, d, e, f);
+    m_OnVoiceMailMsgDelegate(isMsgWaiting, newMsgCount, oldMsgCount, newUrgentMsgCount, oldUrgentMsgCount, msgAccount);
     return;
    }
   }
@@ -324,147 +324,147 @@ namespace MiriTra
     return;
    }
   }
-  public void OnFailToTransfer(int a, int b, string c)
+  public void OnFailToTransfer(int lineNo, int statusCode, string reasonPhrase)
   {
    if(m_OnFailToTransferDelegate != null)
    {
-    m_OnFailToTransferDelegate(a, b, c);
+    m_OnFailToTransferDelegate(lineNo, statusCode, reasonPhrase);
     return;
    }
   }
-  public void OnFailToRegisterEx(int a, string b)
+  public void OnFailToRegisterEx(int statusCode, string reasonPhrase)
   {
    if(m_OnFailToRegisterExDelegate != null)
    {
-    m_OnFailToRegisterExDelegate(a, b);
+    m_OnFailToRegisterExDelegate(statusCode, reasonPhrase);
     return;
    }
   }
-  public void OnFailToReRegisterEx(int a, string b)
+  public void OnFailToReRegisterEx(int statusCode, string reasonPhrase)
   {
    if(m_OnFailToReRegisterExDelegate != null)
    {
-    m_OnFailToReRegisterExDelegate(a, b);
+    m_OnFailToReRegisterExDelegate(statusCode, reasonPhrase);
     return;
    }
   }
-  public void OnSessionLostEvent(int a)
+  public void OnSessionLostEvent(int lineNo)
   {
    if(m_OnSessionLostEventDelegate != null)
    {
-    m_OnSessionLostEventDelegate(a);
+    m_OnSessionLostEventDelegate(lineNo);
     return;
    }
   }
-  public void OnSuccessToHold(int a)
+  public void OnSuccessToHold(int lineNo)
   {
    if(m_OnSuccessToHoldDelegate != null)
    {
-    m_OnSuccessToHoldDelegate(a);
+    m_OnSuccessToHoldDelegate(lineNo);
     return;
    }
   }
-  public void OnTryingToHold(int a)
+  public void OnTryingToHold(int lineNo)
   {
    if(m_OnTryingToHoldDelegate != null)
    {
-    m_OnTryingToHoldDelegate(a);
+    m_OnTryingToHoldDelegate(lineNo);
     return;
    }
   }
-  public void OnFailToHold(int a)
+  public void OnFailToHold(int lineNo)
   {
    if(m_OnFailToHoldDelegate != null)
    {
-    m_OnFailToHoldDelegate(a);
+    m_OnFailToHoldDelegate(lineNo);
     return;
    }
   }
-  public void OnSuccessToUnHold(int a)
+  public void OnSuccessToUnHold(int lineNo)
   {
    if(m_OnSuccessToUnHoldDelegate != null)
    {
-    m_OnSuccessToUnHoldDelegate(a);
+    m_OnSuccessToUnHoldDelegate(lineNo);
     return;
    }
   }
-  public void OnTryingToUnHold(int a)
+  public void OnTryingToUnHold(int lineNo)
   {
    if(m_OnTryingToUnHoldDelegate != null)
    {
-    m_OnTryingToUnHoldDelegate(a);
+    m_OnTryingToUnHoldDelegate(lineNo);
     return;
    }
   }
-  public void OnFailToUnHold(int a)
+  public void OnFailToUnHold(int lineNo)
   {
    if(m_OnFailToUnHoldDelegate != null)
    {
-    m_OnFailToUnHoldDelegate(a);
+    m_OnFailToUnHoldDelegate(lineNo);
     return;
    }
   }
-  public void OnChatContactStatus(string a, int b)
+  public void OnChatContactStatus(string userName, int statusId)
   {
    if(m_OnChatContactStatusDelegate != null)
    {
-    m_OnChatContactStatusDelegate(a, b);
+    m_OnChatContactStatusDelegate(userName, statusId);
     return;
    }
   }
-  public void OnChatSendMsgTextSuccess(string a, string b, int c)
+  public void OnChatSendMsgTextSuccess(string userName, string msgText, int userValue32bit)
   {
    if(m_OnChatSendMsgTextSuccessDelegate != null)
    {
-    m_OnChatSendMsgTextSuccessDelegate(a, b, c);
+    m_OnChatSendMsgTextSuccessDelegate(userName, msgText, userValue32bit);
     return;
    }
   }
-  public void OnChatSendMsgTextFail(string a, int b, string c, string d, int e)
+  public void OnChatSendMsgTextFail(string userName, int statusCode, string reasonPhrase, string msgText, int userValue32bit)
   {
    if(m_OnChatSendMsgTextFailDelegate != null)
    {
-    m_OnChatSendMsgTextFailDelegate(a, b, c, d, e);
+    m_OnChatSendMsgTextFailDelegate(userName, statusCode, reasonPhrase, msgText, userValue32bit);
     return;
    }
   }
-  public void OnChatSendMsgTypingSuccess(string a, int b)
+  public void OnChatSendMsgTypingSuccess(string userName, int userValue32bit)
   {
    if(m_OnChatSendMsgTypingSuccessDelegate != null)
    {
-    m_OnChatSendMsgTypingSuccessDelegate(a, b);
+    m_OnChatSendMsgTypingSuccessDelegate(userName, userValue32bit);
     return;
    }
   }
-  public void OnChatSendMsgTypingFail(string a, int b, string c, int d)
+  public void OnChatSendMsgTypingFail(string userName, int statusCode, string reasonPhrase, int userValue32bit)
   {
    if(m_OnChatSendMsgTypingFailDelegate != null)
    {
-    m_OnChatSendMsgTypingFailDelegate(a, b, c, d);
+    m_OnChatSendMsgTypingFailDelegate(userName, statusCode, reasonPhrase, userValue32bit);
     return;
    }
   }
-  public void OnChatRecvMsgText(string a, string b)
+  public void OnChatRecvMsgText(string userName, string msgText)
   {
    if(m_OnChatRecvMsgTextDelegate != null)
    {
-    m_OnChatRecvMsgTextDelegate(a, b);
+    m_OnChatRecvMsgTextDelegate(userName, msgText);
     return;
    }
   }
-  public void OnChatRecvMsgTypingStart(string a)
+  public void OnChatRecvMsgTypingStart(string userName)
   {
    if(m_OnChatRecvMsgTypingStartDelegate != null)
    {
-    m_OnChatRecvMsgTypingStartDelegate(a);
+    m_OnChatRecvMsgTypingStartDelegate(userName);
     return;
    }
   }
-  public void OnChatRecvMsgTypingStop(string a)
+  public void OnChatRecvMsgTypingStop(string userName)
   {
    if(m_OnChatRecvMsgTypingStopDelegate != null)
    {
-    m_OnChatRecvMsgTypingStopDelegate(a);
+    m_OnChatRecvMsgTypingStopDelegate(userName);
     return;
    }
   }
@@ -472,38 +472,38 @@ namespace MiriTra
   /// The PCM event passes only ints. Any audio data has to be reached through those values, because
   /// no buffer is passed in the call itself.
   /// </summary>
-  public void OnVoiceStreamPCM(int a, int b, int c)
+  public void OnVoiceStreamPCM(int lineNo, int dataPCM, int sizePCM)
   {
    if(m_OnVoiceStreamPCMDelegate != null)
    {
-    m_OnVoiceStreamPCMDelegate(a, b, c);
+    m_OnVoiceStreamPCMDelegate(lineNo, dataPCM, sizePCM);
     return;
    }
   }
   /// <summary>
   /// The AMD event pairs an int with a bool; the call passes them on unchanged.
   /// </summary>
-  public void OnDetectedAMD(int a, bool b)
+  public void OnDetectedAMD(int lineNo, bool isHuman)
   {
    if(m_OnDetectedAMDDelegate != null)
    {
-    m_OnDetectedAMDDelegate(a, b);
+    m_OnDetectedAMDDelegate(lineNo, isHuman);
     return;
    }
   }
-  public void OnHoldCall(int a)
+  public void OnHoldCall(int lineNo)
   {
    if(m_OnHoldCallDelegate != null)
    {
-    m_OnHoldCallDelegate(a);
+    m_OnHoldCallDelegate(lineNo);
     return;
    }
   }
-  public void OnUnHoldCall(int a)
+  public void OnUnHoldCall(int lineNo)
   {
    if(m_OnUnHoldCallDelegate != null)
    {
-    m_OnUnHoldCallDelegate(a);
+    m_OnUnHoldCallDelegate(lineNo);
     return;
    }
   }
