@@ -1383,24 +1383,21 @@ namespace AxMiriTra {
                 // in step if the method is renamed.
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LineVoiceChannelSPK", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.LineVoiceChannelSPK(lineNo, channel);
-            return r;
+            return this.ocx.LineVoiceChannelSPK(lineNo, channel);
         }
         
         public virtual bool ChatAddContact(string userName) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ChatAddContact", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.ChatAddContact(userName);
-            return r;
+            return this.ocx.ChatAddContact(userName);
         }
         
         public virtual bool ChatRemoveContact(string userName) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ChatRemoveContact", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.ChatRemoveContact(userName);
-            return r;
+            return this.ocx.ChatRemoveContact(userName);
         }
         
         /// <summary>
@@ -1411,56 +1408,49 @@ namespace AxMiriTra {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ChatSendMessageTyping", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.ChatSendMessageTyping(userName, userValue32bit);
-            return r;
+            return this.ocx.ChatSendMessageTyping(userName, userValue32bit);
         }
         
         public virtual bool ChatSetMyStatus(int statusId) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ChatSetMyStatus", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.ChatSetMyStatus(statusId);
-            return r;
+            return this.ocx.ChatSetMyStatus(statusId);
         }
         
         public virtual bool ChatSendMessageText(string userName, string msgText, int msgType, int userValue32bit) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ChatSendMessageText", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.ChatSendMessageText(userName, msgText, msgType, userValue32bit);
-            return r;
+            return this.ocx.ChatSendMessageText(userName, msgText, msgType, userValue32bit);
         }
         
         public virtual bool VoiceChanger(int pitch) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("VoiceChanger", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.VoiceChanger(pitch);
-            return r;
+            return this.ocx.VoiceChanger(pitch);
         }
         
         public virtual bool ForwardCall(bool enable, string toUserName) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ForwardCall", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.ForwardCall(enable, toUserName);
-            return r;
+            return this.ocx.ForwardCall(enable, toUserName);
         }
         
         public virtual bool GetStartMyIP() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetStartMyIP", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.GetStartMyIP();
-            return r;
+            return this.ocx.GetStartMyIP();
         }
         
         public virtual string GetNextMyIP() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetNextMyIP", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string r = this.ocx.GetNextMyIP();
-            return r;
+            return this.ocx.GetNextMyIP();
         }
         
         /// <summary>
@@ -1471,24 +1461,21 @@ namespace AxMiriTra {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PlayAddPCM", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.PlayAddPCM(lineNo, dataPCM, sizePCM);
-            return r;
+            return this.ocx.PlayAddPCM(lineNo, dataPCM, sizePCM);
         }
         
         public virtual bool PlayResetPCM(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PlayResetPCM", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.PlayResetPCM(lineNo);
-            return r;
+            return this.ocx.PlayResetPCM(lineNo);
         }
         
         public virtual bool CaptureStreamPCM(int lineNo, bool enable) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CaptureStreamPCM", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.CaptureStreamPCM(lineNo, enable);
-            return r;
+            return this.ocx.CaptureStreamPCM(lineNo, enable);
         }
         
         /// <summary>
@@ -1498,72 +1485,63 @@ namespace AxMiriTra {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DetectAMD", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.DetectAMD(lineNo, enable, analysisTime, silenceTime, silenceCount);
-            return r;
+            return this.ocx.DetectAMD(lineNo, enable, analysisTime, silenceTime, silenceCount);
         }
         
         public virtual int GetAudioInDevId(int deviceId) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetAudioInDevId", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int r = this.ocx.GetAudioInDevId(deviceId);
-            return r;
+            return this.ocx.GetAudioInDevId(deviceId);
         }
         
         public virtual int GetAudioOutDevId(int deviceId) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetAudioOutDevId", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int r = this.ocx.GetAudioOutDevId(deviceId);
-            return r;
+            return this.ocx.GetAudioOutDevId(deviceId);
         }
         
         public virtual bool IsLineConnected(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("IsLineConnected", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.IsLineConnected(lineNo);
-            return r;
+            return this.ocx.IsLineConnected(lineNo);
         }
         
         public virtual bool ConnectCall(int lineNo, string fromURI, string toURI, int inputDeviceId, int outputDeviceId) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ConnectCall", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.ConnectCall(lineNo, fromURI, toURI, inputDeviceId, outputDeviceId);
-            return r;
+            return this.ocx.ConnectCall(lineNo, fromURI, toURI, inputDeviceId, outputDeviceId);
         }
         
         public virtual bool AddCustomHeader(int lineNo, int reqId, string name, string value) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddCustomHeader", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.AddCustomHeader(lineNo, reqId, name, value);
-            return r;
+            return this.ocx.AddCustomHeader(lineNo, reqId, name, value);
         }
         
         public virtual bool RemoveCustomHeader(int lineNo, int reqId, string name) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RemoveCustomHeader", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.RemoveCustomHeader(lineNo, reqId, name);
-            return r;
+            return this.ocx.RemoveCustomHeader(lineNo, reqId, name);
         }
         
         public virtual bool RemoveCustomHeaderAll(int lineNo, int reqId) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RemoveCustomHeaderAll", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.RemoveCustomHeaderAll(lineNo, reqId);
-            return r;
+            return this.ocx.RemoveCustomHeaderAll(lineNo, reqId);
         }
         
         public virtual bool ActivateQosSIP(int priorityQos) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ActivateQosSIP", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.ActivateQosSIP(priorityQos);
-            return r;
+            return this.ocx.ActivateQosSIP(priorityQos);
         }
         
         public virtual void DeactivateQosSIP() {
@@ -1577,8 +1555,7 @@ namespace AxMiriTra {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ActivateQosRTP", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.ActivateQosRTP(lineNo, priorityQos);
-            return r;
+            return this.ocx.ActivateQosRTP(lineNo, priorityQos);
         }
         
         public virtual void DeactivateQosRTP(int lineNo) {
@@ -1592,72 +1569,63 @@ namespace AxMiriTra {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EnableForceInfoDTMF", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.EnableForceInfoDTMF(lineNo);
-            return r;
+            return this.ocx.EnableForceInfoDTMF(lineNo);
         }
         
         public virtual bool DisableForceInfoDTMF(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DisableForceInfoDTMF", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.DisableForceInfoDTMF(lineNo);
-            return r;
+            return this.ocx.DisableForceInfoDTMF(lineNo);
         }
         
         public virtual bool EnableForceRfc2833DTMF(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EnableForceRfc2833DTMF", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.EnableForceRfc2833DTMF(lineNo);
-            return r;
+            return this.ocx.EnableForceRfc2833DTMF(lineNo);
         }
         
         public virtual bool DisableForceRfc2833DTMF(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DisableForceRfc2833DTMF", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.DisableForceRfc2833DTMF(lineNo);
-            return r;
+            return this.ocx.DisableForceRfc2833DTMF(lineNo);
         }
         
         public virtual int GetCountPacketLost(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetCountPacketLost", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int r = this.ocx.GetCountPacketLost(lineNo);
-            return r;
+            return this.ocx.GetCountPacketLost(lineNo);
         }
         
         public virtual int GetSizeJitterBuffer(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetSizeJitterBuffer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int r = this.ocx.GetSizeJitterBuffer(lineNo);
-            return r;
+            return this.ocx.GetSizeJitterBuffer(lineNo);
         }
         
         public virtual bool ChangeMEDIA(int lineNo, int inputDeviceId, int outputDeviceId) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ChangeMEDIA", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.ChangeMEDIA(lineNo, inputDeviceId, outputDeviceId);
-            return r;
+            return this.ocx.ChangeMEDIA(lineNo, inputDeviceId, outputDeviceId);
         }
         
         public virtual bool OpenMediaSecondry(int inputDeviceId, int outputDeviceId) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("OpenMediaSecondry", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.OpenMediaSecondry(inputDeviceId, outputDeviceId);
-            return r;
+            return this.ocx.OpenMediaSecondry(inputDeviceId, outputDeviceId);
         }
         
         public virtual bool CloseMediaSecondry() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CloseMediaSecondry", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.CloseMediaSecondry();
-            return r;
+            return this.ocx.CloseMediaSecondry();
         }
         
         /// <summary>
@@ -1678,8 +1646,7 @@ namespace AxMiriTra {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetLicenceKey", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.SetLicenceKey(licenceKey);
-            return r;
+            return this.ocx.SetLicenceKey(licenceKey);
         }
         
         /// <summary>
@@ -1689,120 +1656,105 @@ namespace AxMiriTra {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetZalvinorObjectError", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int r = this.ocx.GetZalvinorObjectError();
-            return r;
+            return this.ocx.GetZalvinorObjectError();
         }
         
         public virtual bool CloseLine(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CloseLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.CloseLine(lineNo);
-            return r;
+            return this.ocx.CloseLine(lineNo);
         }
         
         public virtual bool Connect(int lineNo, string toURI, int inputDeviceId, int outputDeviceId) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Connect", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.Connect(lineNo, toURI, inputDeviceId, outputDeviceId);
-            return r;
+            return this.ocx.Connect(lineNo, toURI, inputDeviceId, outputDeviceId);
         }
         
         public virtual bool Disconnect(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Disconnect", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.Disconnect(lineNo);
-            return r;
+            return this.ocx.Disconnect(lineNo);
         }
         
         public virtual bool AcceptCall(int lineNo, string callId, int inputDeviceId, int outputDeviceId) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AcceptCall", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.AcceptCall(lineNo, callId, inputDeviceId, outputDeviceId);
-            return r;
+            return this.ocx.AcceptCall(lineNo, callId, inputDeviceId, outputDeviceId);
         }
         
         public virtual bool RejectCall(string callId) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RejectCall", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.RejectCall(callId);
-            return r;
+            return this.ocx.RejectCall(callId);
         }
         
         public virtual bool TransferCall(int lineNo, string toURI) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TransferCall", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.TransferCall(lineNo, toURI);
-            return r;
+            return this.ocx.TransferCall(lineNo, toURI);
         }
         
         public virtual bool HoldLine(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("HoldLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.HoldLine(lineNo);
-            return r;
+            return this.ocx.HoldLine(lineNo);
         }
         
         public virtual bool UnHoldLine(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("UnHoldLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.UnHoldLine(lineNo);
-            return r;
+            return this.ocx.UnHoldLine(lineNo);
         }
         
         public virtual bool RegisterToProxy(int expire) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RegisterToProxy", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.RegisterToProxy(expire);
-            return r;
+            return this.ocx.RegisterToProxy(expire);
         }
         
         public virtual bool UnRegisterToProxy() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("UnRegisterToProxy", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.UnRegisterToProxy();
-            return r;
+            return this.ocx.UnRegisterToProxy();
         }
         
         public virtual bool IsLineOpen(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("IsLineOpen", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.IsLineOpen(lineNo);
-            return r;
+            return this.ocx.IsLineOpen(lineNo);
         }
         
         public virtual bool IsLineHold(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("IsLineHold", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.IsLineHold(lineNo);
-            return r;
+            return this.ocx.IsLineHold(lineNo);
         }
         
         public virtual bool IsLineBusy(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("IsLineBusy", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.IsLineBusy(lineNo);
-            return r;
+            return this.ocx.IsLineBusy(lineNo);
         }
         
         public virtual bool EnableKeepAlive(int seconds) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EnableKeepAlive", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.EnableKeepAlive(seconds);
-            return r;
+            return this.ocx.EnableKeepAlive(seconds);
         }
         
         public virtual void DisableKeepAlive() {
@@ -1830,232 +1782,203 @@ namespace AxMiriTra {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SelectVoiceCodec", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.SelectVoiceCodec(codecNo);
-            return r;
+            return this.ocx.SelectVoiceCodec(codecNo);
         }
         
         public virtual bool DeselectVoiceCodec(int codecNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DeselectVoiceCodec", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.DeselectVoiceCodec(codecNo);
-            return r;
+            return this.ocx.DeselectVoiceCodec(codecNo);
         }
         
         public virtual string GetMyIP() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetMyIP", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string r = this.ocx.GetMyIP();
-            return r;
+            return this.ocx.GetMyIP();
         }
         
         public virtual bool DigitDTMF(int lineNo, string digit) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DigitDTMF", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.DigitDTMF(lineNo, digit);
-            return r;
+            return this.ocx.DigitDTMF(lineNo, digit);
         }
         
         public virtual bool MuteMic(bool mute) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MuteMic", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.MuteMic(mute);
-            return r;
+            return this.ocx.MuteMic(mute);
         }
         
         public virtual bool MuteSpk(bool mute) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MuteSpk", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.MuteSpk(mute);
-            return r;
+            return this.ocx.MuteSpk(mute);
         }
         
         public virtual int GetMicVolume() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetMicVolume", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int r = this.ocx.GetMicVolume();
-            return r;
+            return this.ocx.GetMicVolume();
         }
         
         public virtual bool SetMicVolume(int volume) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetMicVolume", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.SetMicVolume(volume);
-            return r;
+            return this.ocx.SetMicVolume(volume);
         }
         
         public virtual int GetSpkVolume() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetSpkVolume", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int r = this.ocx.GetSpkVolume();
-            return r;
+            return this.ocx.GetSpkVolume();
         }
         
         public virtual bool SetSpkVolume(int volume) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetSpkVolume", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.SetSpkVolume(volume);
-            return r;
+            return this.ocx.SetSpkVolume(volume);
         }
         
         public virtual bool EnableMicBoost() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EnableMicBoost", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.EnableMicBoost();
-            return r;
+            return this.ocx.EnableMicBoost();
         }
         
         public virtual bool DisableMicBoost() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DisableMicBoost", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.DisableMicBoost();
-            return r;
+            return this.ocx.DisableMicBoost();
         }
         
         public virtual bool IsMicBoostEnable() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("IsMicBoostEnable", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.IsMicBoostEnable();
-            return r;
+            return this.ocx.IsMicBoostEnable();
         }
         
         public virtual bool EnableAGC(int level) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EnableAGC", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.EnableAGC(level);
-            return r;
+            return this.ocx.EnableAGC(level);
         }
         
         public virtual bool DisableAGC() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DisableAGC", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.DisableAGC();
-            return r;
+            return this.ocx.DisableAGC();
         }
         
         public virtual bool EnableEchoNoiseCancellation() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EnableEchoNoiseCancellation", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.EnableEchoNoiseCancellation();
-            return r;
+            return this.ocx.EnableEchoNoiseCancellation();
         }
         
         public virtual bool DisableEchoNoiseCancellation() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DisableEchoNoiseCancellation", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.DisableEchoNoiseCancellation();
-            return r;
+            return this.ocx.DisableEchoNoiseCancellation();
         }
         
         public virtual bool IsRecording(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("IsRecording", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.IsRecording(lineNo);
-            return r;
+            return this.ocx.IsRecording(lineNo);
         }
         
         public virtual bool StopRecording(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StopRecording", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.StopRecording(lineNo);
-            return r;
+            return this.ocx.StopRecording(lineNo);
         }
         
         public virtual bool ResetRecording(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ResetRecording", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.ResetRecording(lineNo);
-            return r;
+            return this.ocx.ResetRecording(lineNo);
         }
         
         public virtual bool SaveRecordingToWaveFile(int lineNo, string fileName) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SaveRecordingToWaveFile", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.SaveRecordingToWaveFile(lineNo, fileName);
-            return r;
+            return this.ocx.SaveRecordingToWaveFile(lineNo, fileName);
         }
         
         public virtual bool IsWaveFilePlaying(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("IsWaveFilePlaying", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.IsWaveFilePlaying(lineNo);
-            return r;
+            return this.ocx.IsWaveFilePlaying(lineNo);
         }
         
         public virtual bool PlayWaveOpen(int lineNo, string fileName) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PlayWaveOpen", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.PlayWaveOpen(lineNo, fileName);
-            return r;
+            return this.ocx.PlayWaveOpen(lineNo, fileName);
         }
         
         public virtual bool PlayWaveSkipTo(int lineNo, int seconds) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PlayWaveSkipTo", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.PlayWaveSkipTo(lineNo, seconds);
-            return r;
+            return this.ocx.PlayWaveSkipTo(lineNo, seconds);
         }
         
         public virtual int PlayWaveTotalTime(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PlayWaveTotalTime", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int r = this.ocx.PlayWaveTotalTime(lineNo);
-            return r;
+            return this.ocx.PlayWaveTotalTime(lineNo);
         }
         
         public virtual bool PlayWavePause(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PlayWavePause", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.PlayWavePause(lineNo);
-            return r;
+            return this.ocx.PlayWavePause(lineNo);
         }
         
         public virtual bool PlayWaveStart(int lineNo, bool listen) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PlayWaveStart", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.PlayWaveStart(lineNo, listen);
-            return r;
+            return this.ocx.PlayWaveStart(lineNo, listen);
         }
         
         public virtual bool PlayWaveStop(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PlayWaveStop", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.PlayWaveStop(lineNo);
-            return r;
+            return this.ocx.PlayWaveStop(lineNo);
         }
         
         public virtual int PlayWavePosition(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PlayWavePosition", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int r = this.ocx.PlayWavePosition(lineNo);
-            return r;
+            return this.ocx.PlayWavePosition(lineNo);
         }
         
         public virtual void EnableDonotDisturb() {
@@ -2076,32 +1999,28 @@ namespace AxMiriTra {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EnableForceInbandDTMF", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.EnableForceInbandDTMF(lineNo);
-            return r;
+            return this.ocx.EnableForceInbandDTMF(lineNo);
         }
         
         public virtual bool DisableForceInbandDTMF(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DisableForceInbandDTMF", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.DisableForceInbandDTMF(lineNo);
-            return r;
+            return this.ocx.DisableForceInbandDTMF(lineNo);
         }
         
         public virtual bool SetDTMFVolume(int volume) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetDTMFVolume", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.SetDTMFVolume(volume);
-            return r;
+            return this.ocx.SetDTMFVolume(volume);
         }
         
         public virtual int GetDTMFVolume() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetDTMFVolume", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int r = this.ocx.GetDTMFVolume();
-            return r;
+            return this.ocx.GetDTMFVolume();
         }
         
         /// <summary>
@@ -2113,112 +2032,98 @@ namespace AxMiriTra {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Initialize", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.Initialize(bindToListenIP, listenIP, listenPort, fromURI, sIPOutBoundProxy, sIPProxy, loginId, loginPwd, useSoundDevice, totalLine);
-            return r;
+            return this.ocx.Initialize(bindToListenIP, listenIP, listenPort, fromURI, sIPOutBoundProxy, sIPProxy, loginId, loginPwd, useSoundDevice, totalLine);
         }
         
         public virtual bool StartRecording(int lineNo, int recordVoice, bool recordCompress) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StartRecording", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.StartRecording(lineNo, recordVoice, recordCompress);
-            return r;
+            return this.ocx.StartRecording(lineNo, recordVoice, recordCompress);
         }
         
         public virtual int GetMicSoundLevel() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetMicSoundLevel", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int r = this.ocx.GetMicSoundLevel();
-            return r;
+            return this.ocx.GetMicSoundLevel();
         }
         
         public virtual int GetSpkSoundLevel() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetSpkSoundLevel", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int r = this.ocx.GetSpkSoundLevel();
-            return r;
+            return this.ocx.GetSpkSoundLevel();
         }
         
         public virtual int GetOutboundCodec(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetOutboundCodec", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int r = this.ocx.GetOutboundCodec(lineNo);
-            return r;
+            return this.ocx.GetOutboundCodec(lineNo);
         }
         
         public virtual int GetInboundCodec(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetInboundCodec", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int r = this.ocx.GetInboundCodec(lineNo);
-            return r;
+            return this.ocx.GetInboundCodec(lineNo);
         }
         
         public virtual bool OpenLine(int lineNo, bool bindToRTPRxIP, string rTPRxIP, int rTPRxPort) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("OpenLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.OpenLine(lineNo, bindToRTPRxIP, rTPRxIP, rTPRxPort);
-            return r;
+            return this.ocx.OpenLine(lineNo, bindToRTPRxIP, rTPRxIP, rTPRxPort);
         }
         
         public virtual int GetAudioInDevTotal() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetAudioInDevTotal", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int r = this.ocx.GetAudioInDevTotal();
-            return r;
+            return this.ocx.GetAudioInDevTotal();
         }
         
         public virtual int GetAudioOutDevTotal() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetAudioOutDevTotal", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int r = this.ocx.GetAudioOutDevTotal();
-            return r;
+            return this.ocx.GetAudioOutDevTotal();
         }
         
         public virtual string GetAudioOutDevName(int deviceId) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetAudioOutDevName", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string r = this.ocx.GetAudioOutDevName(deviceId);
-            return r;
+            return this.ocx.GetAudioOutDevName(deviceId);
         }
         
         public virtual string GetAudioInDevName(int deviceId) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetAudioInDevName", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string r = this.ocx.GetAudioInDevName(deviceId);
-            return r;
+            return this.ocx.GetAudioInDevName(deviceId);
         }
         
         public virtual string GetVersionSDK() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetVersionSDK", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string r = this.ocx.GetVersionSDK();
-            return r;
+            return this.ocx.GetVersionSDK();
         }
         
         public virtual string GetVersionFile() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetVersionFile", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string r = this.ocx.GetVersionFile();
-            return r;
+            return this.ocx.GetVersionFile();
         }
         
         public virtual bool JoinTwoLine(int lineNoA, int lineNoB) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("JoinTwoLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.JoinTwoLine(lineNoA, lineNoB);
-            return r;
+            return this.ocx.JoinTwoLine(lineNoA, lineNoB);
         }
         
         /// <summary>
@@ -2235,32 +2140,28 @@ namespace AxMiriTra {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MuteLineSPK", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.MuteLineSPK(lineNo, enable);
-            return r;
+            return this.ocx.MuteLineSPK(lineNo, enable);
         }
         
         public virtual bool MuteLineMIC(int lineNo, bool enable) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MuteLineMIC", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.MuteLineMIC(lineNo, enable);
-            return r;
+            return this.ocx.MuteLineMIC(lineNo, enable);
         }
         
         public virtual bool SetSpkSoftVolume(int volume) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetSpkSoftVolume", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.SetSpkSoftVolume(volume);
-            return r;
+            return this.ocx.SetSpkSoftVolume(volume);
         }
         
         public virtual string GetCallId(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetCallId", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string r = this.ocx.GetCallId(lineNo);
-            return r;
+            return this.ocx.GetCallId(lineNo);
         }
         
         /// <summary>
@@ -2271,88 +2172,77 @@ namespace AxMiriTra {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("InitializeEx", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.InitializeEx(bindToListenIP, listenIP, listenPort, userName, login, loginPwd, displayName, domainRealm, sIPProxy, sIPOutBoundProxy, useSoundDevice, totalLine);
-            return r;
+            return this.ocx.InitializeEx(bindToListenIP, listenIP, listenPort, userName, login, loginPwd, displayName, domainRealm, sIPProxy, sIPOutBoundProxy, useSoundDevice, totalLine);
         }
         
         public virtual bool DialCall(int lineNo, string dialNo, int inputDeviceId, int outputDeviceId) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DialCall", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.DialCall(lineNo, dialNo, inputDeviceId, outputDeviceId);
-            return r;
+            return this.ocx.DialCall(lineNo, dialNo, inputDeviceId, outputDeviceId);
         }
         
         public virtual bool TransferCallEx(int lineNo, string toUserName) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TransferCallEx", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.TransferCallEx(lineNo, toUserName);
-            return r;
+            return this.ocx.TransferCallEx(lineNo, toUserName);
         }
         
         public virtual bool PlayWaveClose(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PlayWaveClose", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.PlayWaveClose(lineNo);
-            return r;
+            return this.ocx.PlayWaveClose(lineNo);
         }
         
         public virtual bool SetLineSpkVol(int lineNo, int volume) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetLineSpkVol", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.SetLineSpkVol(lineNo, volume);
-            return r;
+            return this.ocx.SetLineSpkVol(lineNo, volume);
         }
         
         public virtual int GetLineSpkVol(int lineNo) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetLineSpkVol", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int r = this.ocx.GetLineSpkVol(lineNo);
-            return r;
+            return this.ocx.GetLineSpkVol(lineNo);
         }
         
         public virtual bool SetUserAgentSIP(string userAgentName) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetUserAgentSIP", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.SetUserAgentSIP(userAgentName);
-            return r;
+            return this.ocx.SetUserAgentSIP(userAgentName);
         }
         
         public virtual string GetUserAgentSIP() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetUserAgentSIP", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string r = this.ocx.GetUserAgentSIP();
-            return r;
+            return this.ocx.GetUserAgentSIP();
         }
         
         public virtual bool SetSubjectSDP(string subjectSDP) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetSubjectSDP", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.SetSubjectSDP(subjectSDP);
-            return r;
+            return this.ocx.SetSubjectSDP(subjectSDP);
         }
         
         public virtual string GetSubjectSDP() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetSubjectSDP", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string r = this.ocx.GetSubjectSDP();
-            return r;
+            return this.ocx.GetSubjectSDP();
         }
         
         public virtual bool ConfAllowLine(int lineNo, bool allowListen, bool allowSpeak) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ConfAllowLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool r = this.ocx.ConfAllowLine(lineNo, allowListen, allowSpeak);
-            return r;
+            return this.ocx.ConfAllowLine(lineNo, allowListen, allowSpeak);
         }
         
         /// <summary>
