@@ -15,8 +15,8 @@ Partial Public Class MainForm
 
             ' The timers are stopped and the meters zeroed before UnInitialize, so no tick reads
             ' from the engine after it has been torn down.
-            TimerTick.Enabled = 0
-            ProgressTimer.Enabled = 0
+            TimerTick.Enabled = False
+            ProgressTimer.Enabled = False
             SpkProgBar.Value = 0
             MicProgBar.Value = 0
 
@@ -158,8 +158,8 @@ Partial Public Class MainForm
         ' lists come from the engine.
         UpdateSoundDevices()
         UpdateStatusCombo()
-        TimerTick.Enabled = 1
-        ProgressTimer.Enabled = 1
+        TimerTick.Enabled = True
+        ProgressTimer.Enabled = True
         BtnDial.Visible = True
         BtnHangUp.Visible = True
 
@@ -167,9 +167,8 @@ Partial Public Class MainForm
 
     Private Sub BtnDial_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDial.Click
         Dim i As Integer
-        Dim m_strInOut As String
-        Dim m_strTempNoCode As String
-        Dim m_nCharNo As Integer
+        Dim strChar As String
+        Dim strDigits As String
         Dim ascval As Integer
         Dim phoneNumber As String
         Dim nPhoneNumberLen As Integer
@@ -179,8 +178,8 @@ Partial Public Class MainForm
         phoneNumber = EditPhoneNo.Text
         nPhoneNumberLen = Len(phoneNumber)
 
-        m_strInOut = ""
-        m_strTempNoCode = ""
+        strChar = ""
+        strDigits = ""
 
         'remove non digit from telephone number
         'this code is nessesary because when you right-click and do a copy and pate
@@ -190,27 +189,25 @@ Partial Public Class MainForm
         For i = 1 To nPhoneNumberLen
             ' Only the characters 0 to 9 (ASCII 48 to 57) are kept. For example, "+1 (555)
             ' 123-4567" becomes "15551234567".
-            m_strInOut = Mid$(phoneNumber, i, 1)
-            ascval = Val(Asc(m_strInOut))
+            strChar = Mid$(phoneNumber, i, 1)
+            ascval = Asc(strChar)
             If ascval < 48 Or ascval > 57 Then
-                m_strInOut = ""
+                strChar = ""
             End If
-            m_strTempNoCode = m_strTempNoCode & m_strInOut
+            strDigits = strDigits & strChar
         Next i
 
         'if the first char is a "1" we chop it off as well
         'this will not chop any 1's that are in the middle of the number
 
-        Dim tempvar As String
-        tempvar = m_strTempNoCode
         ' Mid$ with a length of 10 also caps the result at 10 digits after the leading 1 is
         ' dropped. For example, "15551234567" becomes "5551234567". A number without a leading 1
         ' keeps all of its digits.
-        If Mid$(tempvar, 1, 1) = "1" Then
-            m_strTempNoCode = Mid$(tempvar, 2, 10)
+        If Mid$(strDigits, 1, 1) = "1" Then
+            strDigits = Mid$(strDigits, 2, 10)
         End If
 
-        EditPhoneNo.Text = m_strTempNoCode
+        EditPhoneNo.Text = strDigits
 
         ' When fewer than 1 trial call is left, TextBox1 is cleared, the Online button is hidden,
         ' the message is shown and the dial is abandoned. Val returns 0 for text that is not a
@@ -245,7 +242,7 @@ Partial Public Class MainForm
 
         ' Combo index 0 is "Default Device", so SelectedIndex - 1 passes -1 for the default device
         ' and i for the device at combo position i + 1.
-        bRet = CBool(ZalvinorSIPUserAgentOCX.DialCall(nLine, EditPhoneNo.Text, ComboAudioIn.SelectedIndex - 1, ComboAudioOut.SelectedIndex - 1))
+        bRet = ZalvinorSIPUserAgentOCX.DialCall(nLine, EditPhoneNo.Text, ComboAudioIn.SelectedIndex - 1, ComboAudioOut.SelectedIndex - 1)
 
         If Not bRet Then
             ErrorMessages()
@@ -662,12 +659,12 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub ZalvinorSIPUserAgentOCX_OnIncomingCall(ByVal sender As System.Object, ByVal e As AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingCallEvent) Handles ZalvinorSIPUserAgentOCX.OnIncomingCall
-        Dim HasCallId As Integer
+        Dim nIndex As Integer
 
         ' The same call id can be reported more than once. It is added only if it is not already
         ' listed, which keeps the two parallel lists aligned.
-        HasCallId = ListIncomingCallIds.FindString(e.callId)
-        If HasCallId = -1 Then
+        nIndex = ListIncomingCallIds.FindString(e.callId)
+        If nIndex = -1 Then
             ListIncomingCallIds.Items.Add(e.callId)
 
             ' The caller's display name is shown when present. Otherwise the user name is shown.
@@ -733,7 +730,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub ZalvinorSIPUserAgentOCX_OnSuccessToConnect(ByVal sender As System.Object, ByVal e As AxMiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToConnectEvent) Handles ZalvinorSIPUserAgentOCX.OnSuccessToConnect
-        Dim spkVol As Integer
+        Dim nVolume As Integer
         StopDialTone()
 
         ' A call that connects on a line other than the one selected in ListLines is put on hold
@@ -747,13 +744,13 @@ Partial Public Class MainForm
 
         AddToStatusLog("Line-" & Str(e.lineNo + 1) & ": Success to connect.")
 
-        spkVol = ZalvinorSIPUserAgentOCX.GetSpkVolume()
+        nVolume = ZalvinorSIPUserAgentOCX.GetSpkVolume()
         ' The engine volume is 25 times the slider value, as set in the Scroll handlers. For
         ' example, an engine volume of 250 gives slider 10. A value that is not a multiple of 25
         ' is rounded when it is stored in the Integer slider value.
-        SliderSpkVol.Value = spkVol / 25
-        spkVol = ZalvinorSIPUserAgentOCX.GetMicVolume()
-        SliderMicVol.Value = spkVol / 25
+        SliderSpkVol.Value = nVolume / 25
+        nVolume = ZalvinorSIPUserAgentOCX.GetMicVolume()
+        SliderMicVol.Value = nVolume / 25
 
         ' The mic boost box is synced from the engine. Setting Checked here raises CheckedChanged,
         ' which writes the same state back.

@@ -216,7 +216,7 @@ Partial Public Class MainForm
                                ByVal TotalNoOfLine As Integer) As Boolean
 
         Dim Success As Boolean = False
-        Dim RtpLocalPort As New Integer
+        Dim RtpLocalPort As Integer
         Dim i As Integer
         Dim Error_Count As Integer
 
