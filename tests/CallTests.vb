@@ -1,6 +1,6 @@
 Imports System.Text
 
-''' <summary>The Main tab's call jobs and the softphone panel's call handlers, end to end.</summary>
+''' <summary>The Main tab's calls and the softphone panel's call handlers, end to end.</summary>
 Public Class CallTests
 
     <Fact>
