@@ -56,7 +56,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnIncomingDiagnostic event.
 /// </summary>
-        public void add_OnIncomingDiagnostic(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingDiagnosticEventHandler mEventSink)
+        public void add_OnIncomingDiagnostic(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingDiagnosticEventHandler handler)
         {
             // One lock on this instance guards every add and remove of every event, because all
             // events share the single connection point and the single sink list.
@@ -85,7 +85,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only this event's field is set on the sink. The remove methods of the other
                 // events skip it because their own field on it stays null.
-                tmpSink.m_OnIncomingDiagnosticDelegate = mEventSink;
+                tmpSink.m_OnIncomingDiagnosticDelegate = handler;
                 // The sink is appended, so for two equal delegates the one added first is the one
                 // the remove loop finds and removes first.
                 m_aEventSinkHelpers.Add(tmpSink);
@@ -96,7 +96,7 @@ namespace MiriTra
 /// Removes an event handler from the OnIncomingDiagnostic event.
 /// </summary>
         public void remove_OnIncomingDiagnostic(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingDiagnosticEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingDiagnosticEventHandler handler)
         {
             // This is the same lock the add methods take, so the list and its count cannot change
             // while the loop below walks it.
@@ -125,7 +125,7 @@ namespace MiriTra
                     // delegate the whole invocation list. So a separately created delegate for the
                     // same method on the same object still matches. Only the first match in list
                     // order is removed.
-                    if ((tmpSink.m_OnIncomingDiagnosticDelegate != null) && (tmpSink.m_OnIncomingDiagnosticDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnIncomingDiagnosticDelegate != null) && (tmpSink.m_OnIncomingDiagnosticDelegate.Equals(handler)))
                     {
                         // The sink leaves the list before Unadvise is called. If Unadvise throws,
                         // the sink is already gone from the list and a second remove will not find
@@ -160,7 +160,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnOutgoingDiagnostic event.
 /// </summary>
-        public void add_OnOutgoingDiagnostic(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnOutgoingDiagnosticEventHandler mEventSink)
+        public void add_OnOutgoingDiagnostic(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnOutgoingDiagnosticEventHandler handler)
         {
             lock (this)
             {
@@ -176,7 +176,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnOutgoingDiagnosticDelegate is set on this sink. That lets
                 // remove_OnOutgoingDiagnostic find it and every other remove skip it.
-                tmpSink.m_OnOutgoingDiagnosticDelegate = mEventSink;
+                tmpSink.m_OnOutgoingDiagnosticDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -185,7 +185,7 @@ namespace MiriTra
 /// Removes an event handler from the OnOutgoingDiagnostic event.
 /// </summary>
         public void remove_OnOutgoingDiagnostic(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnOutgoingDiagnosticEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnOutgoingDiagnosticEventHandler handler)
         {
             lock (this)
             {
@@ -201,7 +201,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnOutgoingDiagnostic, taking the first equal
                     // one in list order.
-                    if ((tmpSink.m_OnOutgoingDiagnosticDelegate != null) && (tmpSink.m_OnOutgoingDiagnosticDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnOutgoingDiagnosticDelegate != null) && (tmpSink.m_OnOutgoingDiagnosticDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -220,7 +220,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnDTMFDigit event.
 /// </summary>
-        public void add_OnDTMFDigit(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnDTMFDigitEventHandler mEventSink)
+        public void add_OnDTMFDigit(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnDTMFDigitEventHandler handler)
         {
             lock (this)
             {
@@ -236,7 +236,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnDTMFDigitDelegate is set on this sink, so only remove_OnDTMFDigit will
                 // match it and pass its cookie to Unadvise.
-                tmpSink.m_OnDTMFDigitDelegate = mEventSink;
+                tmpSink.m_OnDTMFDigitDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -245,7 +245,7 @@ namespace MiriTra
 /// Removes an event handler from the OnDTMFDigit event.
 /// </summary>
         public void remove_OnDTMFDigit(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnDTMFDigitEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnDTMFDigitEventHandler handler)
         {
             lock (this)
             {
@@ -261,7 +261,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnDTMFDigit. A handler added twice needs two
                     // calls here.
-                    if ((tmpSink.m_OnDTMFDigitDelegate != null) && (tmpSink.m_OnDTMFDigitDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnDTMFDigitDelegate != null) && (tmpSink.m_OnDTMFDigitDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -280,7 +280,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnPlayWaveDone event.
 /// </summary>
-        public void add_OnPlayWaveDone(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnPlayWaveDoneEventHandler mEventSink)
+        public void add_OnPlayWaveDone(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnPlayWaveDoneEventHandler handler)
         {
             lock (this)
             {
@@ -296,7 +296,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnPlayWaveDoneDelegate is set on this sink. The other events' removes
                 // skip it on their null checks.
-                tmpSink.m_OnPlayWaveDoneDelegate = mEventSink;
+                tmpSink.m_OnPlayWaveDoneDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -305,7 +305,7 @@ namespace MiriTra
 /// Removes an event handler from the OnPlayWaveDone event.
 /// </summary>
         public void remove_OnPlayWaveDone(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnPlayWaveDoneEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnPlayWaveDoneEventHandler handler)
         {
             lock (this)
             {
@@ -321,7 +321,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnPlayWaveDone. If this was the last sink of
                     // any event, the connection point is released below.
-                    if ((tmpSink.m_OnPlayWaveDoneDelegate != null) && (tmpSink.m_OnPlayWaveDoneDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnPlayWaveDoneDelegate != null) && (tmpSink.m_OnPlayWaveDoneDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -340,7 +340,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnMsgNOTIFY event.
 /// </summary>
-        public void add_OnMsgNOTIFY(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnMsgNOTIFYEventHandler mEventSink)
+        public void add_OnMsgNOTIFY(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnMsgNOTIFYEventHandler handler)
         {
             lock (this)
             {
@@ -356,7 +356,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnMsgNOTIFYDelegate is set on this sink, so only remove_OnMsgNOTIFY can
                 // take it out of the list.
-                tmpSink.m_OnMsgNOTIFYDelegate = mEventSink;
+                tmpSink.m_OnMsgNOTIFYDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -365,7 +365,7 @@ namespace MiriTra
 /// Removes an event handler from the OnMsgNOTIFY event.
 /// </summary>
         public void remove_OnMsgNOTIFY(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnMsgNOTIFYEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnMsgNOTIFYEventHandler handler)
         {
             lock (this)
             {
@@ -381,7 +381,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnMsgNOTIFY, taking the first equal one in
                     // list order.
-                    if ((tmpSink.m_OnMsgNOTIFYDelegate != null) && (tmpSink.m_OnMsgNOTIFYDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnMsgNOTIFYDelegate != null) && (tmpSink.m_OnMsgNOTIFYDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -400,7 +400,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnTryingToUnRegister event.
 /// </summary>
-        public void add_OnTryingToUnRegister(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToUnRegisterEventHandler mEventSink)
+        public void add_OnTryingToUnRegister(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToUnRegisterEventHandler handler)
         {
             lock (this)
             {
@@ -416,7 +416,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnTryingToUnRegisterDelegate is set on this sink. The other events'
                 // removes skip it on their null checks.
-                tmpSink.m_OnTryingToUnRegisterDelegate = mEventSink;
+                tmpSink.m_OnTryingToUnRegisterDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -425,7 +425,7 @@ namespace MiriTra
 /// Removes an event handler from the OnTryingToUnRegister event.
 /// </summary>
         public void remove_OnTryingToUnRegister(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToUnRegisterEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToUnRegisterEventHandler handler)
         {
             lock (this)
             {
@@ -441,7 +441,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnTryingToUnRegister. An unknown handler
                     // leaves the list unchanged.
-                    if ((tmpSink.m_OnTryingToUnRegisterDelegate != null) && (tmpSink.m_OnTryingToUnRegisterDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnTryingToUnRegisterDelegate != null) && (tmpSink.m_OnTryingToUnRegisterDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -460,7 +460,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnFailToUnRegister event.
 /// </summary>
-        public void add_OnFailToUnRegister(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToUnRegisterEventHandler mEventSink)
+        public void add_OnFailToUnRegister(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToUnRegisterEventHandler handler)
         {
             lock (this)
             {
@@ -476,7 +476,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnFailToUnRegisterDelegate is set on this sink, so only
                 // remove_OnFailToUnRegister will match it.
-                tmpSink.m_OnFailToUnRegisterDelegate = mEventSink;
+                tmpSink.m_OnFailToUnRegisterDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -485,7 +485,7 @@ namespace MiriTra
 /// Removes an event handler from the OnFailToUnRegister event.
 /// </summary>
         public void remove_OnFailToUnRegister(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToUnRegisterEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToUnRegisterEventHandler handler)
         {
             lock (this)
             {
@@ -501,7 +501,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnFailToUnRegister, taking the first equal
                     // one in list order.
-                    if ((tmpSink.m_OnFailToUnRegisterDelegate != null) && (tmpSink.m_OnFailToUnRegisterDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnFailToUnRegisterDelegate != null) && (tmpSink.m_OnFailToUnRegisterDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -520,7 +520,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnSuccessToUnRegister event.
 /// </summary>
-        public void add_OnSuccessToUnRegister(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToUnRegisterEventHandler mEventSink)
+        public void add_OnSuccessToUnRegister(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToUnRegisterEventHandler handler)
         {
             lock (this)
             {
@@ -536,7 +536,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnSuccessToUnRegisterDelegate is set on this sink. The other events'
                 // removes skip it on their null checks.
-                tmpSink.m_OnSuccessToUnRegisterDelegate = mEventSink;
+                tmpSink.m_OnSuccessToUnRegisterDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -545,7 +545,7 @@ namespace MiriTra
 /// Removes an event handler from the OnSuccessToUnRegister event.
 /// </summary>
         public void remove_OnSuccessToUnRegister(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToUnRegisterEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToUnRegisterEventHandler handler)
         {
             lock (this)
             {
@@ -561,7 +561,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnSuccessToUnRegister. A handler added twice
                     // needs two calls here.
-                    if ((tmpSink.m_OnSuccessToUnRegisterDelegate != null) && (tmpSink.m_OnSuccessToUnRegisterDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnSuccessToUnRegisterDelegate != null) && (tmpSink.m_OnSuccessToUnRegisterDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -580,7 +580,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnTryingToRegister event.
 /// </summary>
-        public void add_OnTryingToRegister(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToRegisterEventHandler mEventSink)
+        public void add_OnTryingToRegister(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToRegisterEventHandler handler)
         {
             lock (this)
             {
@@ -596,7 +596,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnTryingToRegisterDelegate is set on this sink, so only
                 // remove_OnTryingToRegister can take it out of the list.
-                tmpSink.m_OnTryingToRegisterDelegate = mEventSink;
+                tmpSink.m_OnTryingToRegisterDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -605,7 +605,7 @@ namespace MiriTra
 /// Removes an event handler from the OnTryingToRegister event.
 /// </summary>
         public void remove_OnTryingToRegister(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToRegisterEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToRegisterEventHandler handler)
         {
             lock (this)
             {
@@ -621,7 +621,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnTryingToRegister. If this was the last sink
                     // of any event, the connection point is released below.
-                    if ((tmpSink.m_OnTryingToRegisterDelegate != null) && (tmpSink.m_OnTryingToRegisterDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnTryingToRegisterDelegate != null) && (tmpSink.m_OnTryingToRegisterDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -640,7 +640,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnFailToRegister event.
 /// </summary>
-        public void add_OnFailToRegister(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToRegisterEventHandler mEventSink)
+        public void add_OnFailToRegister(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToRegisterEventHandler handler)
         {
             lock (this)
             {
@@ -656,7 +656,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnFailToRegisterDelegate is set on this sink. remove_OnFailToRegisterEx
                 // tests a different field, so it never matches this sink.
-                tmpSink.m_OnFailToRegisterDelegate = mEventSink;
+                tmpSink.m_OnFailToRegisterDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -665,7 +665,7 @@ namespace MiriTra
 /// Removes an event handler from the OnFailToRegister event.
 /// </summary>
         public void remove_OnFailToRegister(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToRegisterEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToRegisterEventHandler handler)
         {
             lock (this)
             {
@@ -681,7 +681,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnFailToRegister, not those made by
                     // add_OnFailToRegisterEx, and takes the first equal one.
-                    if ((tmpSink.m_OnFailToRegisterDelegate != null) && (tmpSink.m_OnFailToRegisterDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnFailToRegisterDelegate != null) && (tmpSink.m_OnFailToRegisterDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -700,7 +700,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnSuccessToRegister event.
 /// </summary>
-        public void add_OnSuccessToRegister(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToRegisterEventHandler mEventSink)
+        public void add_OnSuccessToRegister(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToRegisterEventHandler handler)
         {
             lock (this)
             {
@@ -716,7 +716,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnSuccessToRegisterDelegate is set on this sink. The other events'
                 // removes skip it on their null checks.
-                tmpSink.m_OnSuccessToRegisterDelegate = mEventSink;
+                tmpSink.m_OnSuccessToRegisterDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -725,7 +725,7 @@ namespace MiriTra
 /// Removes an event handler from the OnSuccessToRegister event.
 /// </summary>
         public void remove_OnSuccessToRegister(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToRegisterEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToRegisterEventHandler handler)
         {
             lock (this)
             {
@@ -741,7 +741,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnSuccessToRegister, taking the first equal
                     // one in list order.
-                    if ((tmpSink.m_OnSuccessToRegisterDelegate != null) && (tmpSink.m_OnSuccessToRegisterDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnSuccessToRegisterDelegate != null) && (tmpSink.m_OnSuccessToRegisterDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -760,7 +760,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnFailToConnect event.
 /// </summary>
-        public void add_OnFailToConnect(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToConnectEventHandler mEventSink)
+        public void add_OnFailToConnect(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToConnectEventHandler handler)
         {
             lock (this)
             {
@@ -776,7 +776,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnFailToConnectDelegate is set on this sink, so only
                 // remove_OnFailToConnect will match it.
-                tmpSink.m_OnFailToConnectDelegate = mEventSink;
+                tmpSink.m_OnFailToConnectDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -785,7 +785,7 @@ namespace MiriTra
 /// Removes an event handler from the OnFailToConnect event.
 /// </summary>
         public void remove_OnFailToConnect(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToConnectEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToConnectEventHandler handler)
         {
             lock (this)
             {
@@ -801,7 +801,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnFailToConnect. An unknown handler leaves
                     // the list unchanged.
-                    if ((tmpSink.m_OnFailToConnectDelegate != null) && (tmpSink.m_OnFailToConnectDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnFailToConnectDelegate != null) && (tmpSink.m_OnFailToConnectDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -820,7 +820,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnConnecting event.
 /// </summary>
-        public void add_OnConnecting(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnConnectingEventHandler mEventSink)
+        public void add_OnConnecting(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnConnectingEventHandler handler)
         {
             lock (this)
             {
@@ -836,7 +836,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnConnectingDelegate is set on this sink. The other events' removes skip
                 // it on their null checks.
-                tmpSink.m_OnConnectingDelegate = mEventSink;
+                tmpSink.m_OnConnectingDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -845,7 +845,7 @@ namespace MiriTra
 /// Removes an event handler from the OnConnecting event.
 /// </summary>
         public void remove_OnConnecting(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnConnectingEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnConnectingEventHandler handler)
         {
             lock (this)
             {
@@ -861,7 +861,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnConnecting. A handler added twice needs two
                     // calls here.
-                    if ((tmpSink.m_OnConnectingDelegate != null) && (tmpSink.m_OnConnectingDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnConnectingDelegate != null) && (tmpSink.m_OnConnectingDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -880,7 +880,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnIncomingCallRingingStart event.
 /// </summary>
-        public void add_OnIncomingCallRingingStart(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingCallRingingStartEventHandler mEventSink)
+        public void add_OnIncomingCallRingingStart(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingCallRingingStartEventHandler handler)
         {
             lock (this)
             {
@@ -896,7 +896,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnIncomingCallRingingStartDelegate is set on this sink. The Stop event
                 // keeps its own sinks, so removing one does not touch the other.
-                tmpSink.m_OnIncomingCallRingingStartDelegate = mEventSink;
+                tmpSink.m_OnIncomingCallRingingStartDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -905,7 +905,7 @@ namespace MiriTra
 /// Removes an event handler from the OnIncomingCallRingingStart event.
 /// </summary>
         public void remove_OnIncomingCallRingingStart(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingCallRingingStartEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingCallRingingStartEventHandler handler)
         {
             lock (this)
             {
@@ -921,7 +921,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnIncomingCallRingingStart, taking the first
                     // equal one in list order.
-                    if ((tmpSink.m_OnIncomingCallRingingStartDelegate != null) && (tmpSink.m_OnIncomingCallRingingStartDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnIncomingCallRingingStartDelegate != null) && (tmpSink.m_OnIncomingCallRingingStartDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -940,7 +940,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnIncomingCallRingingStop event.
 /// </summary>
-        public void add_OnIncomingCallRingingStop(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingCallRingingStopEventHandler mEventSink)
+        public void add_OnIncomingCallRingingStop(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingCallRingingStopEventHandler handler)
         {
             lock (this)
             {
@@ -956,7 +956,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnIncomingCallRingingStopDelegate is set on this sink, so only
                 // remove_OnIncomingCallRingingStop will match it.
-                tmpSink.m_OnIncomingCallRingingStopDelegate = mEventSink;
+                tmpSink.m_OnIncomingCallRingingStopDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -965,7 +965,7 @@ namespace MiriTra
 /// Removes an event handler from the OnIncomingCallRingingStop event.
 /// </summary>
         public void remove_OnIncomingCallRingingStop(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingCallRingingStopEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingCallRingingStopEventHandler handler)
         {
             lock (this)
             {
@@ -981,7 +981,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnIncomingCallRingingStop. If this was the
                     // last sink of any event, the connection point is released below.
-                    if ((tmpSink.m_OnIncomingCallRingingStopDelegate != null) && (tmpSink.m_OnIncomingCallRingingStopDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnIncomingCallRingingStopDelegate != null) && (tmpSink.m_OnIncomingCallRingingStopDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -1000,7 +1000,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnDisconnectCall event.
 /// </summary>
-        public void add_OnDisconnectCall(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnDisconnectCallEventHandler mEventSink)
+        public void add_OnDisconnectCall(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnDisconnectCallEventHandler handler)
         {
             lock (this)
             {
@@ -1016,7 +1016,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnDisconnectCallDelegate is set on this sink. The other events' removes
                 // skip it on their null checks.
-                tmpSink.m_OnDisconnectCallDelegate = mEventSink;
+                tmpSink.m_OnDisconnectCallDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -1025,7 +1025,7 @@ namespace MiriTra
 /// Removes an event handler from the OnDisconnectCall event.
 /// </summary>
         public void remove_OnDisconnectCall(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnDisconnectCallEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnDisconnectCallEventHandler handler)
         {
             lock (this)
             {
@@ -1041,7 +1041,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnDisconnectCall, taking the first equal one
                     // in list order.
-                    if ((tmpSink.m_OnDisconnectCallDelegate != null) && (tmpSink.m_OnDisconnectCallDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnDisconnectCallDelegate != null) && (tmpSink.m_OnDisconnectCallDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -1060,7 +1060,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnCallTransferAccepted event.
 /// </summary>
-        public void add_OnCallTransferAccepted(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnCallTransferAcceptedEventHandler mEventSink)
+        public void add_OnCallTransferAccepted(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnCallTransferAcceptedEventHandler handler)
         {
             lock (this)
             {
@@ -1076,7 +1076,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnCallTransferAcceptedDelegate is set on this sink, so only
                 // remove_OnCallTransferAccepted can take it out of the list.
-                tmpSink.m_OnCallTransferAcceptedDelegate = mEventSink;
+                tmpSink.m_OnCallTransferAcceptedDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -1085,7 +1085,7 @@ namespace MiriTra
 /// Removes an event handler from the OnCallTransferAccepted event.
 /// </summary>
         public void remove_OnCallTransferAccepted(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnCallTransferAcceptedEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnCallTransferAcceptedEventHandler handler)
         {
             lock (this)
             {
@@ -1101,7 +1101,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnCallTransferAccepted. An unknown handler
                     // leaves the list unchanged.
-                    if ((tmpSink.m_OnCallTransferAcceptedDelegate != null) && (tmpSink.m_OnCallTransferAcceptedDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnCallTransferAcceptedDelegate != null) && (tmpSink.m_OnCallTransferAcceptedDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -1120,7 +1120,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnProvisionalResponse event.
 /// </summary>
-        public void add_OnProvisionalResponse(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnProvisionalResponseEventHandler mEventSink)
+        public void add_OnProvisionalResponse(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnProvisionalResponseEventHandler handler)
         {
             lock (this)
             {
@@ -1136,7 +1136,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnProvisionalResponseDelegate is set on this sink. The other events'
                 // removes skip it on their null checks.
-                tmpSink.m_OnProvisionalResponseDelegate = mEventSink;
+                tmpSink.m_OnProvisionalResponseDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -1145,7 +1145,7 @@ namespace MiriTra
 /// Removes an event handler from the OnProvisionalResponse event.
 /// </summary>
         public void remove_OnProvisionalResponse(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnProvisionalResponseEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnProvisionalResponseEventHandler handler)
         {
             lock (this)
             {
@@ -1161,7 +1161,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnProvisionalResponse. A handler added twice
                     // needs two calls here.
-                    if ((tmpSink.m_OnProvisionalResponseDelegate != null) && (tmpSink.m_OnProvisionalResponseDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnProvisionalResponseDelegate != null) && (tmpSink.m_OnProvisionalResponseDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -1180,7 +1180,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnRedirectionResponse event.
 /// </summary>
-        public void add_OnRedirectionResponse(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnRedirectionResponseEventHandler mEventSink)
+        public void add_OnRedirectionResponse(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnRedirectionResponseEventHandler handler)
         {
             lock (this)
             {
@@ -1196,7 +1196,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnRedirectionResponseDelegate is set on this sink, so only
                 // remove_OnRedirectionResponse will match it.
-                tmpSink.m_OnRedirectionResponseDelegate = mEventSink;
+                tmpSink.m_OnRedirectionResponseDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -1205,7 +1205,7 @@ namespace MiriTra
 /// Removes an event handler from the OnRedirectionResponse event.
 /// </summary>
         public void remove_OnRedirectionResponse(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnRedirectionResponseEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnRedirectionResponseEventHandler handler)
         {
             lock (this)
             {
@@ -1221,7 +1221,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnRedirectionResponse, taking the first equal
                     // one in list order.
-                    if ((tmpSink.m_OnRedirectionResponseDelegate != null) && (tmpSink.m_OnRedirectionResponseDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnRedirectionResponseDelegate != null) && (tmpSink.m_OnRedirectionResponseDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -1240,7 +1240,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnRequestFailureResponse event.
 /// </summary>
-        public void add_OnRequestFailureResponse(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnRequestFailureResponseEventHandler mEventSink)
+        public void add_OnRequestFailureResponse(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnRequestFailureResponseEventHandler handler)
         {
             lock (this)
             {
@@ -1256,7 +1256,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnRequestFailureResponseDelegate is set on this sink. The other events'
                 // removes skip it on their null checks.
-                tmpSink.m_OnRequestFailureResponseDelegate = mEventSink;
+                tmpSink.m_OnRequestFailureResponseDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -1265,7 +1265,7 @@ namespace MiriTra
 /// Removes an event handler from the OnRequestFailureResponse event.
 /// </summary>
         public void remove_OnRequestFailureResponse(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnRequestFailureResponseEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnRequestFailureResponseEventHandler handler)
         {
             lock (this)
             {
@@ -1281,7 +1281,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnRequestFailureResponse. If this was the
                     // last sink of any event, the connection point is released below.
-                    if ((tmpSink.m_OnRequestFailureResponseDelegate != null) && (tmpSink.m_OnRequestFailureResponseDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnRequestFailureResponseDelegate != null) && (tmpSink.m_OnRequestFailureResponseDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -1300,7 +1300,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnServerFailureResponse event.
 /// </summary>
-        public void add_OnServerFailureResponse(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnServerFailureResponseEventHandler mEventSink)
+        public void add_OnServerFailureResponse(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnServerFailureResponseEventHandler handler)
         {
             lock (this)
             {
@@ -1316,7 +1316,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnServerFailureResponseDelegate is set on this sink, so only
                 // remove_OnServerFailureResponse can take it out of the list.
-                tmpSink.m_OnServerFailureResponseDelegate = mEventSink;
+                tmpSink.m_OnServerFailureResponseDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -1325,7 +1325,7 @@ namespace MiriTra
 /// Removes an event handler from the OnServerFailureResponse event.
 /// </summary>
         public void remove_OnServerFailureResponse(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnServerFailureResponseEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnServerFailureResponseEventHandler handler)
         {
             lock (this)
             {
@@ -1341,7 +1341,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnServerFailureResponse, taking the first
                     // equal one in list order.
-                    if ((tmpSink.m_OnServerFailureResponseDelegate != null) && (tmpSink.m_OnServerFailureResponseDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnServerFailureResponseDelegate != null) && (tmpSink.m_OnServerFailureResponseDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -1360,7 +1360,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnGeneralFailureResponse event.
 /// </summary>
-        public void add_OnGeneralFailureResponse(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnGeneralFailureResponseEventHandler mEventSink)
+        public void add_OnGeneralFailureResponse(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnGeneralFailureResponseEventHandler handler)
         {
             lock (this)
             {
@@ -1376,7 +1376,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnGeneralFailureResponseDelegate is set on this sink. The other events'
                 // removes skip it on their null checks.
-                tmpSink.m_OnGeneralFailureResponseDelegate = mEventSink;
+                tmpSink.m_OnGeneralFailureResponseDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -1385,7 +1385,7 @@ namespace MiriTra
 /// Removes an event handler from the OnGeneralFailureResponse event.
 /// </summary>
         public void remove_OnGeneralFailureResponse(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnGeneralFailureResponseEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnGeneralFailureResponseEventHandler handler)
         {
             lock (this)
             {
@@ -1401,7 +1401,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnGeneralFailureResponse. An unknown handler
                     // leaves the list unchanged.
-                    if ((tmpSink.m_OnGeneralFailureResponseDelegate != null) && (tmpSink.m_OnGeneralFailureResponseDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnGeneralFailureResponseDelegate != null) && (tmpSink.m_OnGeneralFailureResponseDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -1420,7 +1420,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnSuccessToConnect event.
 /// </summary>
-        public void add_OnSuccessToConnect(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToConnectEventHandler mEventSink)
+        public void add_OnSuccessToConnect(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToConnectEventHandler handler)
         {
             lock (this)
             {
@@ -1436,7 +1436,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnSuccessToConnectDelegate is set on this sink, so only
                 // remove_OnSuccessToConnect will match it.
-                tmpSink.m_OnSuccessToConnectDelegate = mEventSink;
+                tmpSink.m_OnSuccessToConnectDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -1445,7 +1445,7 @@ namespace MiriTra
 /// Removes an event handler from the OnSuccessToConnect event.
 /// </summary>
         public void remove_OnSuccessToConnect(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToConnectEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToConnectEventHandler handler)
         {
             lock (this)
             {
@@ -1461,7 +1461,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnSuccessToConnect. A handler added twice
                     // needs two calls here.
-                    if ((tmpSink.m_OnSuccessToConnectDelegate != null) && (tmpSink.m_OnSuccessToConnectDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnSuccessToConnectDelegate != null) && (tmpSink.m_OnSuccessToConnectDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -1480,7 +1480,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnIncomingCall event.
 /// </summary>
-        public void add_OnIncomingCall(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingCallEventHandler mEventSink)
+        public void add_OnIncomingCall(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingCallEventHandler handler)
         {
             lock (this)
             {
@@ -1496,7 +1496,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnIncomingCallDelegate is set on this sink. The ringing events keep their
                 // own sinks and fields.
-                tmpSink.m_OnIncomingCallDelegate = mEventSink;
+                tmpSink.m_OnIncomingCallDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -1505,7 +1505,7 @@ namespace MiriTra
 /// Removes an event handler from the OnIncomingCall event.
 /// </summary>
         public void remove_OnIncomingCall(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingCallEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnIncomingCallEventHandler handler)
         {
             lock (this)
             {
@@ -1521,7 +1521,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnIncomingCall, taking the first equal one in
                     // list order.
-                    if ((tmpSink.m_OnIncomingCallDelegate != null) && (tmpSink.m_OnIncomingCallDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnIncomingCallDelegate != null) && (tmpSink.m_OnIncomingCallDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -1540,7 +1540,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnVoiceMailMsg event.
 /// </summary>
-        public void add_OnVoiceMailMsg(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnVoiceMailMsgEventHandler mEventSink)
+        public void add_OnVoiceMailMsg(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnVoiceMailMsgEventHandler handler)
         {
             lock (this)
             {
@@ -1556,7 +1556,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnVoiceMailMsgDelegate is set on this sink. The other events' removes
                 // skip it on their null checks.
-                tmpSink.m_OnVoiceMailMsgDelegate = mEventSink;
+                tmpSink.m_OnVoiceMailMsgDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -1565,7 +1565,7 @@ namespace MiriTra
 /// Removes an event handler from the OnVoiceMailMsg event.
 /// </summary>
         public void remove_OnVoiceMailMsg(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnVoiceMailMsgEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnVoiceMailMsgEventHandler handler)
         {
             lock (this)
             {
@@ -1581,7 +1581,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnVoiceMailMsg. If this was the last sink of
                     // any event, the connection point is released below.
-                    if ((tmpSink.m_OnVoiceMailMsgDelegate != null) && (tmpSink.m_OnVoiceMailMsgDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnVoiceMailMsgDelegate != null) && (tmpSink.m_OnVoiceMailMsgDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -1600,7 +1600,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnTryingToReRegister event.
 /// </summary>
-        public void add_OnTryingToReRegister(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToReRegisterEventHandler mEventSink)
+        public void add_OnTryingToReRegister(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToReRegisterEventHandler handler)
         {
             lock (this)
             {
@@ -1616,7 +1616,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnTryingToReRegisterDelegate is set on this sink, so only
                 // remove_OnTryingToReRegister can take it out of the list.
-                tmpSink.m_OnTryingToReRegisterDelegate = mEventSink;
+                tmpSink.m_OnTryingToReRegisterDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -1625,7 +1625,7 @@ namespace MiriTra
 /// Removes an event handler from the OnTryingToReRegister event.
 /// </summary>
         public void remove_OnTryingToReRegister(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToReRegisterEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToReRegisterEventHandler handler)
         {
             lock (this)
             {
@@ -1641,7 +1641,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnTryingToReRegister, taking the first equal
                     // one in list order.
-                    if ((tmpSink.m_OnTryingToReRegisterDelegate != null) && (tmpSink.m_OnTryingToReRegisterDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnTryingToReRegisterDelegate != null) && (tmpSink.m_OnTryingToReRegisterDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -1660,7 +1660,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnFailToReRegister event.
 /// </summary>
-        public void add_OnFailToReRegister(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToReRegisterEventHandler mEventSink)
+        public void add_OnFailToReRegister(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToReRegisterEventHandler handler)
         {
             lock (this)
             {
@@ -1677,7 +1677,7 @@ namespace MiriTra
                 // Only m_OnFailToReRegisterDelegate is set on this sink.
                 // remove_OnFailToReRegisterEx tests a different field, so it never matches this
                 // sink.
-                tmpSink.m_OnFailToReRegisterDelegate = mEventSink;
+                tmpSink.m_OnFailToReRegisterDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -1686,7 +1686,7 @@ namespace MiriTra
 /// Removes an event handler from the OnFailToReRegister event.
 /// </summary>
         public void remove_OnFailToReRegister(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToReRegisterEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToReRegisterEventHandler handler)
         {
             lock (this)
             {
@@ -1702,7 +1702,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnFailToReRegister, not those made by
                     // add_OnFailToReRegisterEx. An unknown handler leaves the list unchanged.
-                    if ((tmpSink.m_OnFailToReRegisterDelegate != null) && (tmpSink.m_OnFailToReRegisterDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnFailToReRegisterDelegate != null) && (tmpSink.m_OnFailToReRegisterDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -1721,7 +1721,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnSuccessToReRegister event.
 /// </summary>
-        public void add_OnSuccessToReRegister(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToReRegisterEventHandler mEventSink)
+        public void add_OnSuccessToReRegister(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToReRegisterEventHandler handler)
         {
             lock (this)
             {
@@ -1737,7 +1737,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnSuccessToReRegisterDelegate is set on this sink. The other events'
                 // removes skip it on their null checks.
-                tmpSink.m_OnSuccessToReRegisterDelegate = mEventSink;
+                tmpSink.m_OnSuccessToReRegisterDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -1746,7 +1746,7 @@ namespace MiriTra
 /// Removes an event handler from the OnSuccessToReRegister event.
 /// </summary>
         public void remove_OnSuccessToReRegister(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToReRegisterEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToReRegisterEventHandler handler)
         {
             lock (this)
             {
@@ -1762,7 +1762,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnSuccessToReRegister. A handler added twice
                     // needs two calls here.
-                    if ((tmpSink.m_OnSuccessToReRegisterDelegate != null) && (tmpSink.m_OnSuccessToReRegisterDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnSuccessToReRegisterDelegate != null) && (tmpSink.m_OnSuccessToReRegisterDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -1781,7 +1781,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnFailToTransfer event.
 /// </summary>
-        public void add_OnFailToTransfer(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToTransferEventHandler mEventSink)
+        public void add_OnFailToTransfer(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToTransferEventHandler handler)
         {
             lock (this)
             {
@@ -1797,7 +1797,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnFailToTransferDelegate is set on this sink, so only
                 // remove_OnFailToTransfer will match it.
-                tmpSink.m_OnFailToTransferDelegate = mEventSink;
+                tmpSink.m_OnFailToTransferDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -1806,7 +1806,7 @@ namespace MiriTra
 /// Removes an event handler from the OnFailToTransfer event.
 /// </summary>
         public void remove_OnFailToTransfer(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToTransferEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToTransferEventHandler handler)
         {
             lock (this)
             {
@@ -1822,7 +1822,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnFailToTransfer, taking the first equal one
                     // in list order.
-                    if ((tmpSink.m_OnFailToTransferDelegate != null) && (tmpSink.m_OnFailToTransferDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnFailToTransferDelegate != null) && (tmpSink.m_OnFailToTransferDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -1841,7 +1841,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnFailToRegisterEx event.
 /// </summary>
-        public void add_OnFailToRegisterEx(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToRegisterExEventHandler mEventSink)
+        public void add_OnFailToRegisterEx(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToRegisterExEventHandler handler)
         {
             lock (this)
             {
@@ -1857,7 +1857,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnFailToRegisterExDelegate is set on this sink. It is separate from the
                 // OnFailToRegister sinks, so each event needs its own add and remove.
-                tmpSink.m_OnFailToRegisterExDelegate = mEventSink;
+                tmpSink.m_OnFailToRegisterExDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -1866,7 +1866,7 @@ namespace MiriTra
 /// Removes an event handler from the OnFailToRegisterEx event.
 /// </summary>
         public void remove_OnFailToRegisterEx(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToRegisterExEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToRegisterExEventHandler handler)
         {
             lock (this)
             {
@@ -1882,7 +1882,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnFailToRegisterEx. If this was the last sink
                     // of any event, the connection point is released below.
-                    if ((tmpSink.m_OnFailToRegisterExDelegate != null) && (tmpSink.m_OnFailToRegisterExDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnFailToRegisterExDelegate != null) && (tmpSink.m_OnFailToRegisterExDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -1901,7 +1901,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnFailToReRegisterEx event.
 /// </summary>
-        public void add_OnFailToReRegisterEx(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToReRegisterExEventHandler mEventSink)
+        public void add_OnFailToReRegisterEx(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToReRegisterExEventHandler handler)
         {
             lock (this)
             {
@@ -1917,7 +1917,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnFailToReRegisterExDelegate is set on this sink. It is separate from the
                 // OnFailToReRegister sinks.
-                tmpSink.m_OnFailToReRegisterExDelegate = mEventSink;
+                tmpSink.m_OnFailToReRegisterExDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -1926,7 +1926,7 @@ namespace MiriTra
 /// Removes an event handler from the OnFailToReRegisterEx event.
 /// </summary>
         public void remove_OnFailToReRegisterEx(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToReRegisterExEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToReRegisterExEventHandler handler)
         {
             lock (this)
             {
@@ -1942,7 +1942,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnFailToReRegisterEx, taking the first equal
                     // one in list order.
-                    if ((tmpSink.m_OnFailToReRegisterExDelegate != null) && (tmpSink.m_OnFailToReRegisterExDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnFailToReRegisterExDelegate != null) && (tmpSink.m_OnFailToReRegisterExDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -1961,7 +1961,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnSessionLostEvent event.
 /// </summary>
-        public void add_OnSessionLostEvent(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSessionLostEventEventHandler mEventSink)
+        public void add_OnSessionLostEvent(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSessionLostEventEventHandler handler)
         {
             lock (this)
             {
@@ -1977,7 +1977,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnSessionLostEventDelegate is set on this sink. The other events' removes
                 // skip it on their null checks.
-                tmpSink.m_OnSessionLostEventDelegate = mEventSink;
+                tmpSink.m_OnSessionLostEventDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -1986,7 +1986,7 @@ namespace MiriTra
 /// Removes an event handler from the OnSessionLostEvent event.
 /// </summary>
         public void remove_OnSessionLostEvent(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSessionLostEventEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSessionLostEventEventHandler handler)
         {
             lock (this)
             {
@@ -2002,7 +2002,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnSessionLostEvent. An unknown handler leaves
                     // the list unchanged.
-                    if ((tmpSink.m_OnSessionLostEventDelegate != null) && (tmpSink.m_OnSessionLostEventDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnSessionLostEventDelegate != null) && (tmpSink.m_OnSessionLostEventDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -2021,7 +2021,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnSuccessToHold event.
 /// </summary>
-        public void add_OnSuccessToHold(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToHoldEventHandler mEventSink)
+        public void add_OnSuccessToHold(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToHoldEventHandler handler)
         {
             lock (this)
             {
@@ -2037,7 +2037,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnSuccessToHoldDelegate is set on this sink, so only
                 // remove_OnSuccessToHold can take it out of the list.
-                tmpSink.m_OnSuccessToHoldDelegate = mEventSink;
+                tmpSink.m_OnSuccessToHoldDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -2046,7 +2046,7 @@ namespace MiriTra
 /// Removes an event handler from the OnSuccessToHold event.
 /// </summary>
         public void remove_OnSuccessToHold(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToHoldEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToHoldEventHandler handler)
         {
             lock (this)
             {
@@ -2062,7 +2062,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnSuccessToHold. A handler added twice needs
                     // two calls here.
-                    if ((tmpSink.m_OnSuccessToHoldDelegate != null) && (tmpSink.m_OnSuccessToHoldDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnSuccessToHoldDelegate != null) && (tmpSink.m_OnSuccessToHoldDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -2081,7 +2081,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnTryingToHold event.
 /// </summary>
-        public void add_OnTryingToHold(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToHoldEventHandler mEventSink)
+        public void add_OnTryingToHold(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToHoldEventHandler handler)
         {
             lock (this)
             {
@@ -2097,7 +2097,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnTryingToHoldDelegate is set on this sink. The other events' removes
                 // skip it on their null checks.
-                tmpSink.m_OnTryingToHoldDelegate = mEventSink;
+                tmpSink.m_OnTryingToHoldDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -2106,7 +2106,7 @@ namespace MiriTra
 /// Removes an event handler from the OnTryingToHold event.
 /// </summary>
         public void remove_OnTryingToHold(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToHoldEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToHoldEventHandler handler)
         {
             lock (this)
             {
@@ -2122,7 +2122,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnTryingToHold, taking the first equal one in
                     // list order.
-                    if ((tmpSink.m_OnTryingToHoldDelegate != null) && (tmpSink.m_OnTryingToHoldDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnTryingToHoldDelegate != null) && (tmpSink.m_OnTryingToHoldDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -2141,7 +2141,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnFailToHold event.
 /// </summary>
-        public void add_OnFailToHold(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToHoldEventHandler mEventSink)
+        public void add_OnFailToHold(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToHoldEventHandler handler)
         {
             lock (this)
             {
@@ -2157,7 +2157,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnFailToHoldDelegate is set on this sink, so only remove_OnFailToHold
                 // will match it.
-                tmpSink.m_OnFailToHoldDelegate = mEventSink;
+                tmpSink.m_OnFailToHoldDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -2166,7 +2166,7 @@ namespace MiriTra
 /// Removes an event handler from the OnFailToHold event.
 /// </summary>
         public void remove_OnFailToHold(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToHoldEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToHoldEventHandler handler)
         {
             lock (this)
             {
@@ -2182,7 +2182,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnFailToHold. If this was the last sink of
                     // any event, the connection point is released below.
-                    if ((tmpSink.m_OnFailToHoldDelegate != null) && (tmpSink.m_OnFailToHoldDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnFailToHoldDelegate != null) && (tmpSink.m_OnFailToHoldDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -2201,7 +2201,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnSuccessToUnHold event.
 /// </summary>
-        public void add_OnSuccessToUnHold(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToUnHoldEventHandler mEventSink)
+        public void add_OnSuccessToUnHold(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToUnHoldEventHandler handler)
         {
             lock (this)
             {
@@ -2217,7 +2217,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnSuccessToUnHoldDelegate is set on this sink. The other events' removes
                 // skip it on their null checks.
-                tmpSink.m_OnSuccessToUnHoldDelegate = mEventSink;
+                tmpSink.m_OnSuccessToUnHoldDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -2226,7 +2226,7 @@ namespace MiriTra
 /// Removes an event handler from the OnSuccessToUnHold event.
 /// </summary>
         public void remove_OnSuccessToUnHold(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToUnHoldEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnSuccessToUnHoldEventHandler handler)
         {
             lock (this)
             {
@@ -2242,7 +2242,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnSuccessToUnHold, taking the first equal one
                     // in list order.
-                    if ((tmpSink.m_OnSuccessToUnHoldDelegate != null) && (tmpSink.m_OnSuccessToUnHoldDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnSuccessToUnHoldDelegate != null) && (tmpSink.m_OnSuccessToUnHoldDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -2261,7 +2261,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnTryingToUnHold event.
 /// </summary>
-        public void add_OnTryingToUnHold(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToUnHoldEventHandler mEventSink)
+        public void add_OnTryingToUnHold(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToUnHoldEventHandler handler)
         {
             lock (this)
             {
@@ -2277,7 +2277,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnTryingToUnHoldDelegate is set on this sink, so only
                 // remove_OnTryingToUnHold can take it out of the list.
-                tmpSink.m_OnTryingToUnHoldDelegate = mEventSink;
+                tmpSink.m_OnTryingToUnHoldDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -2286,7 +2286,7 @@ namespace MiriTra
 /// Removes an event handler from the OnTryingToUnHold event.
 /// </summary>
         public void remove_OnTryingToUnHold(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToUnHoldEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnTryingToUnHoldEventHandler handler)
         {
             lock (this)
             {
@@ -2302,7 +2302,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnTryingToUnHold. An unknown handler leaves
                     // the list unchanged.
-                    if ((tmpSink.m_OnTryingToUnHoldDelegate != null) && (tmpSink.m_OnTryingToUnHoldDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnTryingToUnHoldDelegate != null) && (tmpSink.m_OnTryingToUnHoldDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -2321,7 +2321,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnFailToUnHold event.
 /// </summary>
-        public void add_OnFailToUnHold(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToUnHoldEventHandler mEventSink)
+        public void add_OnFailToUnHold(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToUnHoldEventHandler handler)
         {
             lock (this)
             {
@@ -2337,7 +2337,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnFailToUnHoldDelegate is set on this sink. The other events' removes
                 // skip it on their null checks.
-                tmpSink.m_OnFailToUnHoldDelegate = mEventSink;
+                tmpSink.m_OnFailToUnHoldDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -2346,7 +2346,7 @@ namespace MiriTra
 /// Removes an event handler from the OnFailToUnHold event.
 /// </summary>
         public void remove_OnFailToUnHold(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToUnHoldEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnFailToUnHoldEventHandler handler)
         {
             lock (this)
             {
@@ -2362,7 +2362,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnFailToUnHold. A handler added twice needs
                     // two calls here.
-                    if ((tmpSink.m_OnFailToUnHoldDelegate != null) && (tmpSink.m_OnFailToUnHoldDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnFailToUnHoldDelegate != null) && (tmpSink.m_OnFailToUnHoldDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -2381,7 +2381,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnChatContactStatus event.
 /// </summary>
-        public void add_OnChatContactStatus(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatContactStatusEventHandler mEventSink)
+        public void add_OnChatContactStatus(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatContactStatusEventHandler handler)
         {
             lock (this)
             {
@@ -2397,7 +2397,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnChatContactStatusDelegate is set on this sink, so only
                 // remove_OnChatContactStatus will match it.
-                tmpSink.m_OnChatContactStatusDelegate = mEventSink;
+                tmpSink.m_OnChatContactStatusDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -2406,7 +2406,7 @@ namespace MiriTra
 /// Removes an event handler from the OnChatContactStatus event.
 /// </summary>
         public void remove_OnChatContactStatus(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatContactStatusEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatContactStatusEventHandler handler)
         {
             lock (this)
             {
@@ -2422,7 +2422,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnChatContactStatus, taking the first equal
                     // one in list order.
-                    if ((tmpSink.m_OnChatContactStatusDelegate != null) && (tmpSink.m_OnChatContactStatusDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnChatContactStatusDelegate != null) && (tmpSink.m_OnChatContactStatusDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -2441,7 +2441,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnChatSendMsgTextSuccess event.
 /// </summary>
-        public void add_OnChatSendMsgTextSuccess(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTextSuccessEventHandler mEventSink)
+        public void add_OnChatSendMsgTextSuccess(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTextSuccessEventHandler handler)
         {
             lock (this)
             {
@@ -2457,7 +2457,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnChatSendMsgTextSuccessDelegate is set on this sink. The Fail event
                 // keeps its own sinks.
-                tmpSink.m_OnChatSendMsgTextSuccessDelegate = mEventSink;
+                tmpSink.m_OnChatSendMsgTextSuccessDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -2466,7 +2466,7 @@ namespace MiriTra
 /// Removes an event handler from the OnChatSendMsgTextSuccess event.
 /// </summary>
         public void remove_OnChatSendMsgTextSuccess(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTextSuccessEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTextSuccessEventHandler handler)
         {
             lock (this)
             {
@@ -2482,7 +2482,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnChatSendMsgTextSuccess. If this was the
                     // last sink of any event, the connection point is released below.
-                    if ((tmpSink.m_OnChatSendMsgTextSuccessDelegate != null) && (tmpSink.m_OnChatSendMsgTextSuccessDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnChatSendMsgTextSuccessDelegate != null) && (tmpSink.m_OnChatSendMsgTextSuccessDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -2501,7 +2501,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnChatSendMsgTextFail event.
 /// </summary>
-        public void add_OnChatSendMsgTextFail(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTextFailEventHandler mEventSink)
+        public void add_OnChatSendMsgTextFail(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTextFailEventHandler handler)
         {
             lock (this)
             {
@@ -2517,7 +2517,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnChatSendMsgTextFailDelegate is set on this sink, so only
                 // remove_OnChatSendMsgTextFail can take it out of the list.
-                tmpSink.m_OnChatSendMsgTextFailDelegate = mEventSink;
+                tmpSink.m_OnChatSendMsgTextFailDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -2526,7 +2526,7 @@ namespace MiriTra
 /// Removes an event handler from the OnChatSendMsgTextFail event.
 /// </summary>
         public void remove_OnChatSendMsgTextFail(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTextFailEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTextFailEventHandler handler)
         {
             lock (this)
             {
@@ -2542,7 +2542,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnChatSendMsgTextFail, taking the first equal
                     // one in list order.
-                    if ((tmpSink.m_OnChatSendMsgTextFailDelegate != null) && (tmpSink.m_OnChatSendMsgTextFailDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnChatSendMsgTextFailDelegate != null) && (tmpSink.m_OnChatSendMsgTextFailDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -2561,7 +2561,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnChatSendMsgTypingSuccess event.
 /// </summary>
-        public void add_OnChatSendMsgTypingSuccess(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTypingSuccessEventHandler mEventSink)
+        public void add_OnChatSendMsgTypingSuccess(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTypingSuccessEventHandler handler)
         {
             lock (this)
             {
@@ -2577,7 +2577,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnChatSendMsgTypingSuccessDelegate is set on this sink. The other events'
                 // removes skip it on their null checks.
-                tmpSink.m_OnChatSendMsgTypingSuccessDelegate = mEventSink;
+                tmpSink.m_OnChatSendMsgTypingSuccessDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -2586,7 +2586,7 @@ namespace MiriTra
 /// Removes an event handler from the OnChatSendMsgTypingSuccess event.
 /// </summary>
         public void remove_OnChatSendMsgTypingSuccess(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTypingSuccessEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTypingSuccessEventHandler handler)
         {
             lock (this)
             {
@@ -2602,7 +2602,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnChatSendMsgTypingSuccess. An unknown
                     // handler leaves the list unchanged.
-                    if ((tmpSink.m_OnChatSendMsgTypingSuccessDelegate != null) && (tmpSink.m_OnChatSendMsgTypingSuccessDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnChatSendMsgTypingSuccessDelegate != null) && (tmpSink.m_OnChatSendMsgTypingSuccessDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -2621,7 +2621,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnChatSendMsgTypingFail event.
 /// </summary>
-        public void add_OnChatSendMsgTypingFail(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTypingFailEventHandler mEventSink)
+        public void add_OnChatSendMsgTypingFail(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTypingFailEventHandler handler)
         {
             lock (this)
             {
@@ -2637,7 +2637,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnChatSendMsgTypingFailDelegate is set on this sink, so only
                 // remove_OnChatSendMsgTypingFail will match it.
-                tmpSink.m_OnChatSendMsgTypingFailDelegate = mEventSink;
+                tmpSink.m_OnChatSendMsgTypingFailDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -2646,7 +2646,7 @@ namespace MiriTra
 /// Removes an event handler from the OnChatSendMsgTypingFail event.
 /// </summary>
         public void remove_OnChatSendMsgTypingFail(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTypingFailEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatSendMsgTypingFailEventHandler handler)
         {
             lock (this)
             {
@@ -2662,7 +2662,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnChatSendMsgTypingFail. A handler added
                     // twice needs two calls here.
-                    if ((tmpSink.m_OnChatSendMsgTypingFailDelegate != null) && (tmpSink.m_OnChatSendMsgTypingFailDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnChatSendMsgTypingFailDelegate != null) && (tmpSink.m_OnChatSendMsgTypingFailDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -2681,7 +2681,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnChatRecvMsgText event.
 /// </summary>
-        public void add_OnChatRecvMsgText(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTextEventHandler mEventSink)
+        public void add_OnChatRecvMsgText(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTextEventHandler handler)
         {
             lock (this)
             {
@@ -2697,7 +2697,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnChatRecvMsgTextDelegate is set on this sink. The other events' removes
                 // skip it on their null checks.
-                tmpSink.m_OnChatRecvMsgTextDelegate = mEventSink;
+                tmpSink.m_OnChatRecvMsgTextDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -2706,7 +2706,7 @@ namespace MiriTra
 /// Removes an event handler from the OnChatRecvMsgText event.
 /// </summary>
         public void remove_OnChatRecvMsgText(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTextEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTextEventHandler handler)
         {
             lock (this)
             {
@@ -2722,7 +2722,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnChatRecvMsgText, taking the first equal one
                     // in list order.
-                    if ((tmpSink.m_OnChatRecvMsgTextDelegate != null) && (tmpSink.m_OnChatRecvMsgTextDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnChatRecvMsgTextDelegate != null) && (tmpSink.m_OnChatRecvMsgTextDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -2741,7 +2741,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnChatRecvMsgTypingStart event.
 /// </summary>
-        public void add_OnChatRecvMsgTypingStart(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTypingStartEventHandler mEventSink)
+        public void add_OnChatRecvMsgTypingStart(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTypingStartEventHandler handler)
         {
             lock (this)
             {
@@ -2757,7 +2757,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnChatRecvMsgTypingStartDelegate is set on this sink. The Stop event
                 // keeps its own sinks.
-                tmpSink.m_OnChatRecvMsgTypingStartDelegate = mEventSink;
+                tmpSink.m_OnChatRecvMsgTypingStartDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -2766,7 +2766,7 @@ namespace MiriTra
 /// Removes an event handler from the OnChatRecvMsgTypingStart event.
 /// </summary>
         public void remove_OnChatRecvMsgTypingStart(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTypingStartEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTypingStartEventHandler handler)
         {
             lock (this)
             {
@@ -2782,7 +2782,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnChatRecvMsgTypingStart. If this was the
                     // last sink of any event, the connection point is released below.
-                    if ((tmpSink.m_OnChatRecvMsgTypingStartDelegate != null) && (tmpSink.m_OnChatRecvMsgTypingStartDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnChatRecvMsgTypingStartDelegate != null) && (tmpSink.m_OnChatRecvMsgTypingStartDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -2801,7 +2801,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnChatRecvMsgTypingStop event.
 /// </summary>
-        public void add_OnChatRecvMsgTypingStop(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTypingStopEventHandler mEventSink)
+        public void add_OnChatRecvMsgTypingStop(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTypingStopEventHandler handler)
         {
             lock (this)
             {
@@ -2817,7 +2817,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnChatRecvMsgTypingStopDelegate is set on this sink, so only
                 // remove_OnChatRecvMsgTypingStop can take it out of the list.
-                tmpSink.m_OnChatRecvMsgTypingStopDelegate = mEventSink;
+                tmpSink.m_OnChatRecvMsgTypingStopDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -2826,7 +2826,7 @@ namespace MiriTra
 /// Removes an event handler from the OnChatRecvMsgTypingStop event.
 /// </summary>
         public void remove_OnChatRecvMsgTypingStop(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTypingStopEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnChatRecvMsgTypingStopEventHandler handler)
         {
             lock (this)
             {
@@ -2842,7 +2842,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnChatRecvMsgTypingStop, taking the first
                     // equal one in list order.
-                    if ((tmpSink.m_OnChatRecvMsgTypingStopDelegate != null) && (tmpSink.m_OnChatRecvMsgTypingStopDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnChatRecvMsgTypingStopDelegate != null) && (tmpSink.m_OnChatRecvMsgTypingStopDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -2861,7 +2861,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnVoiceStreamPCM event.
 /// </summary>
-        public void add_OnVoiceStreamPCM(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnVoiceStreamPCMEventHandler mEventSink)
+        public void add_OnVoiceStreamPCM(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnVoiceStreamPCMEventHandler handler)
         {
             lock (this)
             {
@@ -2877,7 +2877,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnVoiceStreamPCMDelegate is set on this sink. The other events' removes
                 // skip it on their null checks.
-                tmpSink.m_OnVoiceStreamPCMDelegate = mEventSink;
+                tmpSink.m_OnVoiceStreamPCMDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -2886,7 +2886,7 @@ namespace MiriTra
 /// Removes an event handler from the OnVoiceStreamPCM event.
 /// </summary>
         public void remove_OnVoiceStreamPCM(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnVoiceStreamPCMEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnVoiceStreamPCMEventHandler handler)
         {
             lock (this)
             {
@@ -2902,7 +2902,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnVoiceStreamPCM. An unknown handler leaves
                     // the list unchanged.
-                    if ((tmpSink.m_OnVoiceStreamPCMDelegate != null) && (tmpSink.m_OnVoiceStreamPCMDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnVoiceStreamPCMDelegate != null) && (tmpSink.m_OnVoiceStreamPCMDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -2921,7 +2921,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnDetectedAMD event.
 /// </summary>
-        public void add_OnDetectedAMD(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnDetectedAMDEventHandler mEventSink)
+        public void add_OnDetectedAMD(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnDetectedAMDEventHandler handler)
         {
             lock (this)
             {
@@ -2937,7 +2937,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnDetectedAMDDelegate is set on this sink, so only remove_OnDetectedAMD
                 // will match it.
-                tmpSink.m_OnDetectedAMDDelegate = mEventSink;
+                tmpSink.m_OnDetectedAMDDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -2946,7 +2946,7 @@ namespace MiriTra
 /// Removes an event handler from the OnDetectedAMD event.
 /// </summary>
         public void remove_OnDetectedAMD(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnDetectedAMDEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnDetectedAMDEventHandler handler)
         {
             lock (this)
             {
@@ -2962,7 +2962,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnDetectedAMD. A handler added twice needs
                     // two calls here.
-                    if ((tmpSink.m_OnDetectedAMDDelegate != null) && (tmpSink.m_OnDetectedAMDDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnDetectedAMDDelegate != null) && (tmpSink.m_OnDetectedAMDDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -2981,7 +2981,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnHoldCall event.
 /// </summary>
-        public void add_OnHoldCall(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnHoldCallEventHandler mEventSink)
+        public void add_OnHoldCall(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnHoldCallEventHandler handler)
         {
             lock (this)
             {
@@ -2997,7 +2997,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnHoldCallDelegate is set on this sink. It is separate from the
                 // OnSuccessToHold and OnTryingToHold sinks.
-                tmpSink.m_OnHoldCallDelegate = mEventSink;
+                tmpSink.m_OnHoldCallDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -3006,7 +3006,7 @@ namespace MiriTra
 /// Removes an event handler from the OnHoldCall event.
 /// </summary>
         public void remove_OnHoldCall(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnHoldCallEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnHoldCallEventHandler handler)
         {
             lock (this)
             {
@@ -3022,7 +3022,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnHoldCall, taking the first equal one in
                     // list order.
-                    if ((tmpSink.m_OnHoldCallDelegate != null) && (tmpSink.m_OnHoldCallDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnHoldCallDelegate != null) && (tmpSink.m_OnHoldCallDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -3041,7 +3041,7 @@ namespace MiriTra
 /// <summary>
 /// Adds an event handler for the OnUnHoldCall event.
 /// </summary>
-        public void add_OnUnHoldCall(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnUnHoldCallEventHandler mEventSink)
+        public void add_OnUnHoldCall(MiriTra._DZalvinorSIPUserAgentOCXEvents_OnUnHoldCallEventHandler handler)
         {
             lock (this)
             {
@@ -3057,7 +3057,7 @@ namespace MiriTra
                 tmpSink.m_dwCookie = tmpCookie;
                 // Only m_OnUnHoldCallDelegate is set on this sink, so only remove_OnUnHoldCall can
                 // take it out of the list.
-                tmpSink.m_OnUnHoldCallDelegate = mEventSink;
+                tmpSink.m_OnUnHoldCallDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSink);
             }
         }
@@ -3066,7 +3066,7 @@ namespace MiriTra
 /// Removes an event handler from the OnUnHoldCall event.
 /// </summary>
         public void remove_OnUnHoldCall(
-            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnUnHoldCallEventHandler mEventSink)
+            MiriTra._DZalvinorSIPUserAgentOCXEvents_OnUnHoldCallEventHandler handler)
         {
             lock (this)
             {
@@ -3082,7 +3082,7 @@ namespace MiriTra
                                   = (MiriTra._DZalvinorSIPUserAgentOCXEvents_SinkHelper)m_aEventSinkHelpers[index];
                     // Matches only sinks made by add_OnUnHoldCall. If this was the last sink of
                     // any event, the connection point is released below.
-                    if ((tmpSink.m_OnUnHoldCallDelegate != null) && (tmpSink.m_OnUnHoldCallDelegate.Equals(mEventSink)))
+                    if ((tmpSink.m_OnUnHoldCallDelegate != null) && (tmpSink.m_OnUnHoldCallDelegate.Equals(handler)))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
