@@ -61,35 +61,35 @@ Partial Public Class MainForm
     Const SND_NODEFAULT As Int16 = &H2
 
     ''' <summary>
-    ''' This is the number of lines in use. The per-line arrays below skip index 0, so line numbers
-    ''' run from 1 to this value and each array needs this count plus one elements.
+    ''' This is the number of lines in use. The per-line arrays below are indexed by the engine's
+    ''' line number, from 0 to this value minus one.
     ''' </summary>
     Private m_nTotalLine As Integer
     Private m_bPlayDialTone As Boolean
 
-    '  [0] - is invalid
+    '  [i] - engine line i
     Private m_arrayMuteLineSPK As Boolean()
-    '  [0] - is invalid
+    '  [i] - engine line i
     Private m_arrayMuteLineMIC As Boolean()
 
     ' This array for setting Allow Listen Conference
     ' Property setting.
-    ' [0] - is invalid
+    ' [i] - engine line i
     Private m_arrayAllowListenConf As Boolean()
 
     ' This array for setting Allow Speak Conference
     ' Property setting.
-    ' [0] - is invalid
+    ' [i] - engine line i
     Private m_arrayAllowSpeakConf As Boolean()
 
     ' This array for setting Listen Left Speaker only
     ' Property setting.
-    ' [0] - is invalid
+    ' [i] - engine line i
     Private m_arrayListenLeftSpk As Boolean()
 
     ' This array for setting Listen Right Speaker Only
     ' Property setting.
-    ' [0] - is invalid
+    ' [i] - engine line i
     Private m_arrayListenRightSpk As Boolean()
 
 
